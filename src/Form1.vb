@@ -992,7 +992,7 @@ Public Class Form1
 
         Catch ex As Exception
             Dim objLog As New PutLog
-            objLog.a(ex.ToString)
+            objLog.putlog(ex.ToString)
         End Try
 
 
@@ -1992,7 +1992,7 @@ Public Class Form1
             My.Computer.Audio.Play(New IO.MemoryStream(bin), PlayMode)
         Catch ex As Exception
             Dim objLog As New PutLog
-            objLog.a(ex.ToString)
+            objLog.putlog(ex.ToString)
         End Try
 
     End Sub

@@ -1,7 +1,8 @@
 Public Class PutLog
     ''' <summary>
-    ''' The body is empty, so every call discards strLog and has no effect.
+    ''' Appends the time and strLog as one line to log.txt in the working folder.
     ''' </summary>
     Public Sub putlog(ByVal strLog As String)
+        System.IO.File.AppendAllText("log.txt", Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & vbTab & strLog & vbCrLf)
     End Sub
 End Class
