@@ -72,6 +72,7 @@ Partial Class Form1
         Me.mnuObake = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuOption = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSoundChange = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuNtpServer = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEnd = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
@@ -469,7 +470,7 @@ Partial Class Form1
         '
         'mnuOption
         '
-        Me.mnuOption.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSoundChange})
+        Me.mnuOption.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSoundChange, Me.mnuNtpServer})
         Me.mnuOption.Name = "mnuOption"
         Me.mnuOption.Size = New System.Drawing.Size(185, 22)
         Me.mnuOption.Text = "オプション"
@@ -483,6 +484,12 @@ Partial Class Form1
         Me.mnuSoundChange.Size = New System.Drawing.Size(142, 22)
         Me.mnuSoundChange.Text = "好きな音へ変更"
         Me.mnuSoundChange.ToolTipText = "全ての効果音を変更できますよ。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Ctrl+Alt+S"
+        '
+        'mnuNtpServer
+        '
+        Me.mnuNtpServer.Name = "mnuNtpServer"
+        Me.mnuNtpServer.Size = New System.Drawing.Size(142, 22)
+        Me.mnuNtpServer.Text = "NTPサーバー変更"
         '
         'mnuHelp
         '
@@ -645,6 +652,7 @@ Partial Class Form1
     Friend WithEvents mnuPetBentoCalc As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuOption As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSoundChange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNtpServer As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tmrPetBag As System.Windows.Forms.Timer
     Friend WithEvents mnuSkinCheck As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator

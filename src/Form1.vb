@@ -198,6 +198,8 @@ Public Class Form1
             appSettings.SoundFishingStart = strSoundUFishingStart
             appSettings.SoundFishingAlarm = strSoundUFishingAlarm
             appSettings.SoundFishingHook = strSoundUFishingHook
+            appSettings.SoundPetBagStart = strSoundUPetBagStart
+            appSettings.SoundPetBagAlarm = strSoundUPetBagAlarm
 
 
             appSettings.intSkinID = intSkinID
@@ -373,6 +375,8 @@ Public Class Form1
         strSoundUFishingStart = appSettings.SoundFishingStart
         strSoundUFishingAlarm = appSettings.SoundFishingAlarm
         strSoundUFishingHook = appSettings.SoundFishingHook
+        strSoundUPetBagStart = appSettings.SoundPetBagStart
+        strSoundUPetBagAlarm = appSettings.SoundPetBagAlarm
 
         'ランチャー設定
         If appSettings.Launcher1 <> Nothing Then
@@ -1737,7 +1741,7 @@ Public Class Form1
         swcPetBag.Stop()
         swcPetBag.Reset()
         intPetBag = 0
-        PlaySound(strSoundFishingAlarm)
+        PlaySound(strSoundPetBagAlarm)
         LabelPropertyList(mainDispMess, 11)
         ' Powers off only when flgPetBag is set. This tick stops tmrPetBag first, so it acts as a
         ' one-shot timer.
@@ -2003,6 +2007,10 @@ Public Class Form1
 
     Private Sub mnuSoundChange_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSoundChange.Click
         SoundChange.Show()
+    End Sub
+
+    Private Sub mnuNtpServer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNtpServer.Click
+        ChangeNTPServer.Show()
     End Sub
 
     ''' <summary>

@@ -442,7 +442,7 @@ Public Class PetInfo
             If reader.Read() Then
                 lblHint.Text = reader.Item("HINT_STRING")
             Else
-                If intPetID \ 100 * 100 <> intPetID And intPetID <> 0 Then
+                If (intPetID \ 100) * 100 <> intPetID And intPetID <> 0 Then
 
                     lblHint.Text = getRare()
 

@@ -46,6 +46,8 @@ Public Class Settings
     Private _SoundFishingAlarm As String = ""
     Private _SoundFishingHook As String = ""
     Private _SoundTimeSignal As String = ""
+    Private _SoundPetBagStart As String = ""
+    Private _SoundPetBagAlarm As String = ""
 
     '--------------------------------------------------
     ' [触媒] ntp から 日付を取得
@@ -182,6 +184,26 @@ Public Class Settings
 
         Set(ByVal Value As String)
             _SoundTimeSignal = Value
+        End Set
+    End Property
+
+    Public Property SoundPetBagStart() As String
+        Get
+            Return _SoundPetBagStart
+        End Get
+
+        Set(ByVal Value As String)
+            _SoundPetBagStart = Value
+        End Set
+    End Property
+
+    Public Property SoundPetBagAlarm() As String
+        Get
+            Return _SoundPetBagAlarm
+        End Get
+
+        Set(ByVal Value As String)
+            _SoundPetBagAlarm = Value
         End Set
     End Property
 
