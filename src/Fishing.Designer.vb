@@ -139,6 +139,7 @@ Partial Class Fishing
         Me.Controls.Add(Me.lblResult)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "Fishing"
+        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "釣りキチ タイマー"
         CType(Me.btnStart, System.ComponentModel.ISupportInitialize).EndInit()

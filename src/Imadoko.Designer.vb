@@ -60,6 +60,7 @@ Partial Class Imadoko
         Me.Controls.Add(Me.Label1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "Imadoko"
+        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "いまどこ？ブラウザ(位置検索)"
         Me.ResumeLayout(False)

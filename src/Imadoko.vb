@@ -16,7 +16,6 @@ Public Class Imadoko
 
     Private Sub Imadoko_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         conn.Open()
-        Me.ShowInTaskbar = False
         Me.TopMost = True
     End Sub
 #End Region

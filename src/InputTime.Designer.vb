@@ -278,6 +278,7 @@ Partial Class InputTime
         Me.Controls.Add(Me.Button0)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "InputTime"
+        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Form1"
         Me.InputToolTip.SetToolTip(Me, "時間を入力するためのウィンドウです。" & vbCrLf & "一部キーは、キーボードからも入力できます。")

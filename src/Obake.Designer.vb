@@ -79,6 +79,7 @@ Partial Class Obake
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.MaximizeBox = False
         Me.Name = "Obake"
+        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "どろろんおばけ機能(透明化)"
         Me.ObakeToolTip.SetToolTip(Me, "SealClockの透明度を設定します。")

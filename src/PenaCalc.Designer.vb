@@ -323,6 +323,7 @@ Partial Class PenaCalc
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.SizableToolWindow
         Me.KeyPreview = True
         Me.Name = "PenaCalc"
+        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "EXPlorer(経験値計算機)"
         CType(Me.grdMain, System.ComponentModel.ISupportInitialize).EndInit()

@@ -102,6 +102,7 @@ Partial Class PetBag
         Me.Controls.Add(Me.lblResult)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "PetBag"
+        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "ペットかばんタイマー"
         Me.ResumeLayout(False)

@@ -296,6 +296,7 @@ Partial Class SealCalc
         Me.Controls.Add(Me.ButtonKeisan)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "SealCalc"
+        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "SealCalc"
         Me.ToolTipCalc.SetToolTip(Me, "簡易電卓です。小数点の計算はしません。")

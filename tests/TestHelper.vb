@@ -9,11 +9,14 @@ Imports SealClock.My
 Public Module TestHelper
     Private ReadOnly queue As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private uiThread As Thread
+    ''' <summary>An exception that a form's handler let through during the test.</summary>
+    Private uiError As Exception
     Public strBinDir As String = AppDomain.CurrentDomain.BaseDirectory
 
     Public Sub RunUI(ByVal body As Action)
         If uiThread Is Nothing Then
             uiThread = New Thread(Sub()
+                                      AddHandler System.Windows.Forms.Application.ThreadException, Sub(o, ev) uiError = ev.Exception
                                       For Each a In queue.GetConsumingEnumerable()
                                           a()
                                       Next
@@ -26,11 +29,14 @@ Public Module TestHelper
         Dim done As New ManualResetEvent(False)
         queue.Add(Sub()
                       Try
+                          uiError = Nothing
+                          ParkMouse()
                           body()
+                          If uiError IsNot Nothing Then Throw uiError
                       Catch ex As Exception
                           err = ex
                       Finally
-                          For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                          For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
                               f.Dispose()
                           Next
                           done.Set()
@@ -60,6 +66,38 @@ Public Module TestHelper
         Pump(50)
         Return f
     End Function
+
+    Private Sub CallOn(ByVal c As Control, ByVal strName As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(strName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+
+    ''' <summary>Presses and releases a key through the form's own key handlers.</summary>
+    Public Sub Key(ByVal c As Control, ByVal k As Keys)
+        CallOn(c, "OnKeyDown", New KeyEventArgs(k))
+        CallOn(c, "OnKeyUp", New KeyEventArgs(k))
+    End Sub
+
+    ''' <summary>
+    ''' Puts the mouse on (x, y) of the form's client area, where the handlers read it, and clicks
+    ''' through the form's own mouse handlers.
+    ''' </summary>
+    Public Sub ClickAt(ByVal c As Control, ByVal x As Integer, ByVal y As Integer)
+        Cursor.Position = c.PointToScreen(New Drawing.Point(x, y))
+        Pump(30)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
+        CallOn(c, "OnMouseDown", e)
+        CallOn(c, "OnMouseUp", e)
+        CallOn(c, "OnClick", e)
+        ParkMouse()
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the pointer off the windows, so that no mouse message reaches a window after the test
+    ''' closed it.
+    ''' </summary>
+    Public Sub ParkMouse()
+        Cursor.Position = New Drawing.Point(Screen.PrimaryScreen.Bounds.Width - 1, Screen.PrimaryScreen.Bounds.Height - 1)
+    End Sub
 
     Public Sub Pump(ByVal ms As Integer)
         Dim sw = Stopwatch.StartNew()
