@@ -558,8 +558,9 @@ Public Class Form1
             ' Fires while the current time is no earlier than the alarm and at most 5 seconds past
             ' it. The 5-second window keeps the alarm from being missed when a tick is late.
             ' Example: alarm 12:00:00 and clock 12:00:03 give Now=120003, IN=120000, OUT=115958,
-            ' so the alarm fires.
-            If intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT Then
+            ' so the alarm fires. Just after midnight OUT wraps to the previous day (OUT > Now), and
+            ' the window is then the times after OUT or up to Now.
+            If (intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT) Or (intAlarmOUT > intAlarmNow And (intAlarmNow >= intAlarmIN Or intAlarmIN >= intAlarmOUT)) Then
                 'アラーム発動
                 flgAlarmAlert = True
 
@@ -639,7 +640,7 @@ Public Class Form1
             intAlarmIN = Format(intAlarmHH, "00") & Format(intAlarmMM, "00") & Format(intAlarmSS, "00")
             intAlarmOUT = Format(intAlarmMoveHH, "00") & Format(intAlarmMoveMM, "00") & Format(intAlarmMoveSS, "00")
 
-            If intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT Then
+            If (intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT) Or (intAlarmOUT > intAlarmNow And (intAlarmNow >= intAlarmIN Or intAlarmIN >= intAlarmOUT)) Then
                 ' Clears the flag. Example: alarm 12:00:00 and clock 12:00:12 shift to 12:00:02,
                 ' which lies inside the window.
                 flgAlarmAlert = False
@@ -687,7 +688,7 @@ Public Class Form1
             intAlarmIN = Format(intAlarmHH, "00") & Format(intAlarmMM, "00") & Format(intAlarmSS, "00")
             intAlarmOUT = Format(intAlarmMoveHH, "00") & Format(intAlarmMoveMM, "00") & Format(intAlarmMoveSS, "00")
 
-            If intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT Then
+            If (intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT) Or (intAlarmOUT > intAlarmNow And (intAlarmNow >= intAlarmIN Or intAlarmIN >= intAlarmOUT)) Then
                 flgTimeSignal = True
 
                 ' A failure while building the hourly message is swallowed so the chime sound
@@ -753,7 +754,7 @@ Public Class Form1
             intAlarmIN = Format(intAlarmHH, "00") & Format(intAlarmMM, "00") & Format(intAlarmSS, "00")
             intAlarmOUT = Format(intAlarmMoveHH, "00") & Format(intAlarmMoveMM, "00") & Format(intAlarmMoveSS, "00")
 
-            If intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT Then
+            If (intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT) Or (intAlarmOUT > intAlarmNow And (intAlarmNow >= intAlarmIN Or intAlarmIN >= intAlarmOUT)) Then
                 LabelPropertyList(mainDispMess, -1)
                 flgTimeSignal = False
             End If

@@ -155,4 +155,33 @@ Public Class MainWindowTests
                   Assert.Equal(2, f.intInputTimerStatus)
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub J05_AlarmJustAfterMidnightFires()
+        RunUI(Sub()
+                  SetClock(Date.Today.AddDays(1).AddSeconds(1))
+                  NewWorkDir()
+                  Dim f = StartMain()
+                  f.strAlarm = "00:00:03"
+                  f.mnuTimerAlarmSet.PerformClick()
+                  Pump(3500)
+                  Assert.Equal("時間だよ～♪", f.mainDispMess.Text)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J06_TimeSignalShowsTheHourAndClears()
+        RunUI(Sub()
+                  SetClock(Date.Today.AddHours(13).AddSeconds(3598))
+                  NewWorkDir()
+                  Dim f = StartMain()
+                  f.mnuTimeSignal.PerformClick()
+                  Pump(3500)
+                  Assert.Equal("2時です～" & vbCrLf & "ちょっとウトウト…", f.mainDispMess.Text)
+                  SetClock(Date.Today.AddHours(14).AddSeconds(31))
+                  Pump(1500)
+                  Assert.Equal("", f.mainDispMess.Text)
+                  Assert.False(f.flgTimeSignal)
+              End Sub)
+    End Sub
 End Class

@@ -36,6 +36,8 @@ Public Module TestHelper
                       Catch ex As Exception
                           err = ex
                       Finally
+                          File.Delete(strClockFile)
+                          lngClockOffset = 0
                           For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
                               f.Dispose()
                           Next
@@ -44,6 +46,21 @@ Public Module TestHelper
                   End Sub)
         done.WaitOne()
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    Private Const strClockFile As String = "/tmp/sealclock-faketime"
+    Private lngClockOffset As Long = 0
+
+    ''' <summary>
+    ''' Sets the clock the program reads (test.runsettings) as an offset from the real time, so
+    ''' that it runs on from there.
+    ''' </summary>
+    Public Sub SetClock(ByVal dt As Date)
+        ' Written aside and moved in, so that libfaketime never reads a half-written file.
+        lngClockOffset += CLng((dt - Date.Now).TotalSeconds)
+        File.WriteAllText(strClockFile & ".new", lngClockOffset.ToString("+0;-0") & "s")
+        File.Delete(strClockFile)
+        File.Move(strClockFile & ".new", strClockFile)
     End Sub
 
     ''' <summary>A new working folder with a copy of resource/, made current.</summary>
