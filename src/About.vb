@@ -17,12 +17,12 @@ Public Class About
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         LinkLabel1.LinkVisited = True
-        System.Diagnostics.Process.Start("http://sealonline.co.jp")
+        System.Diagnostics.Process.Start("xdg-open", "http://sealonline.co.jp")
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         LinkLabel2.LinkVisited = True
-        System.Diagnostics.Process.Start("http://solmetix.example")
+        System.Diagnostics.Process.Start("xdg-open", "http://solmetix.example")
     End Sub
 
     Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click

@@ -2048,7 +2048,7 @@ Public Class Form1
     End Function
 
     Private Sub mnuSkinCheck_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSkinCheck.Click
-        System.Diagnostics.Process.Start("http://skins.example/sealclock/skinup/")
+        System.Diagnostics.Process.Start("xdg-open", "http://skins.example/sealclock/skinup/")
 
     End Sub
 

@@ -36,7 +36,7 @@ Public Class VersionCheck
 
     Private Sub lnkDownload_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkDownload.LinkClicked
         lnkDownload.LinkVisited = True
-        System.Diagnostics.Process.Start("http://storage.sitehost.example/soft/sealclock.html")
+        System.Diagnostics.Process.Start("xdg-open", "http://storage.sitehost.example/soft/sealclock.html")
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click

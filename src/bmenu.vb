@@ -229,8 +229,9 @@ Public Class bmenu
 #Region "─ 各ボタン処理  ──────────────────────────"
     Private Sub BmenuSealClockLink_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BmenuSealClockLink.Click
         Form1.PlaySound(Form1.strSoundInput)
-        ' Passing a URL to Process.Start opens it with the shell's default handler.
-        System.Diagnostics.Process.Start("http://storage.sitehost.example/soft/sealclock.html")
+        ' Mono's Process.Start does not hand a URL to the desktop, so the desktop's opener is started
+        ' with it.
+        System.Diagnostics.Process.Start("xdg-open", "http://storage.sitehost.example/soft/sealclock.html")
     End Sub
     ''' <summary>
     ''' Pressed image on MouseDown, normal image on MouseUp. The control keeps mouse capture, so
@@ -260,8 +261,7 @@ Public Class bmenu
 
     Private Sub BmenuSRSS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BmenuSRSS.Click
         Form1.PlaySound(Form1.strSoundInput)
-        ' The second argument is passed as command-line arguments to whatever opens the URL.
-        System.Diagnostics.Process.Start("http://webap.sitehost.example/srss/", "SealClock")
+        System.Diagnostics.Process.Start("xdg-open", "http://webap.sitehost.example/srss/")
     End Sub
     Private Sub BmenuSRSS_Mousedown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BmenuSRSS.MouseDown
         BmenuSRSS.BackgroundImage = Form1.hasImageResource!bmnu_SRSS_push.Obj
@@ -272,7 +272,7 @@ Public Class bmenu
 
     Private Sub BmenuSeagle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BmenuSeagle.Click
         Form1.PlaySound(Form1.strSoundInput)
-        System.Diagnostics.Process.Start("http://webap.sitehost.example/seagle/search/")
+        System.Diagnostics.Process.Start("xdg-open", "http://webap.sitehost.example/seagle/search/")
     End Sub
     Private Sub BmenuSeagle_Mousedown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BmenuSeagle.MouseDown
         BmenuSeagle.BackgroundImage = Form1.hasImageResource!bmnu_Seagle_push.Obj
@@ -283,7 +283,7 @@ Public Class bmenu
 
     Private Sub BmenuSkinBBS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BmenuSkinBBS.Click
         Form1.PlaySound(Form1.strSoundInput)
-        System.Diagnostics.Process.Start("http://storage.sitehost.example/sealclock/skinup/")
+        System.Diagnostics.Process.Start("xdg-open", "http://storage.sitehost.example/sealclock/skinup/")
     End Sub
     Private Sub BmenuSkinBBS_Mousedown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BmenuSkinBBS.MouseDown
         BmenuSkinBBS.BackgroundImage = Form1.hasImageResource!bmnu_SkinBBS_push.Obj

@@ -159,12 +159,13 @@ Public Class MainWindowTests
     <Fact>
     Public Sub J05_AlarmJustAfterMidnightFires()
         RunUI(Sub()
-                  SetClock(Date.Today.AddDays(1).AddSeconds(1))
+                  SetClock(Date.Today.AddDays(1).AddMinutes(-1))
+                  Dim dtMidnight As Date = Date.Today.AddDays(1)
                   NewWorkDir()
                   Dim f = StartMain()
-                  f.strAlarm = "00:00:03"
+                  f.strAlarm = "00:00:02"
                   f.mnuTimerAlarmSet.PerformClick()
-                  Pump(3500)
+                  PumpUntil(dtMidnight.AddSeconds(4))
                   Assert.Equal("時間だよ～♪", f.mainDispMess.Text)
               End Sub)
     End Sub
@@ -172,16 +173,141 @@ Public Class MainWindowTests
     <Fact>
     Public Sub J06_TimeSignalShowsTheHourAndClears()
         RunUI(Sub()
-                  SetClock(Date.Today.AddHours(13).AddSeconds(3598))
+                  SetClock(Date.Today.AddHours(13).AddMinutes(59))
+                  Dim dtHour As Date = Date.Today.AddHours(14)
                   NewWorkDir()
                   Dim f = StartMain()
                   f.mnuTimeSignal.PerformClick()
-                  Pump(3500)
+                  PumpUntil(dtHour.AddSeconds(2))
                   Assert.Equal("2時です～" & vbCrLf & "ちょっとウトウト…", f.mainDispMess.Text)
-                  SetClock(Date.Today.AddHours(14).AddSeconds(31))
-                  Pump(1500)
+                  PumpUntil(dtHour.AddSeconds(36))
                   Assert.Equal("", f.mainDispMess.Text)
                   Assert.False(f.flgTimeSignal)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J07_LauncherKeepsADroppedFileAndStartsIt()
+        RunUI(Sub()
+                  NewWorkDir()
+                  Dim strOut As String = Path.Combine(Environment.CurrentDirectory, "started.txt")
+                  Dim strFile As String = RecorderScript(strOut)
+                  Dim f = StartMain()
+                  f.mnuLaunch.PerformClick()
+                  Cursor.Position = f.PointToScreen(New Drawing.Point(300, 290))
+                  Dim data As New DataObject(DataFormats.FileDrop, New String() {strFile})
+                  CallOn(f, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                  ParkMouse()
+                  f.Close()
+                  Assert.Contains("<Launcher1>" & strFile & "</Launcher1>", File.ReadAllText("Setting.xml"))
+                  f = StartMain()
+                  Key(f, Keys.Control Or Keys.D1)
+                  WaitForFile(strOut)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J08_DisplayOptionsHideAndTheTrayIconRestores()
+        RunUI(Sub()
+                  NewWorkDir()
+                  Dim f = StartMain()
+                  f.mnuMainOff.PerformClick()
+                  Assert.False(f.timeDisp.Visible)
+                  f.mnuMainOff.PerformClick()
+                  Assert.True(f.timeDisp.Visible)
+                  f.mnuOverTop.PerformClick()
+                  Assert.True(f.TopMost)
+                  ' With the stopwatch off its start button no longer reacts.
+                  f.mnuStpwOff.PerformClick()
+                  ClickAt(f, 40, 285)
+                  Assert.Equal("", f.mainDispMess.Text)
+                  f.mnuPetoff.PerformClick()
+                  f.tmrown = 60
+                  Key(f, Keys.Control Or Keys.Z)
+                  Assert.False(f.tmrPet.Enabled)
+
+                  f.mnuBmenu.PerformClick()
+                  f.mnuMini.PerformClick()
+                  Assert.False(f.Visible)
+                  Assert.False(MyProject.Forms.bmenu.Visible)
+                  f.GetType().GetMethod("NotifyIcon1_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.NotifyIcon1, EventArgs.Empty})
+                  Assert.True(f.Visible)
+                  Assert.True(MyProject.Forms.bmenu.Visible)
+
+                  ' Dragged far right and up: pulled back to the edge offsets MouseUp allows.
+                  Dim intScreenW As Integer = Screen.PrimaryScreen.Bounds.Width
+                  f.mnuPetoff.PerformClick()
+                  CallOn(f, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+                  CallOn(f, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 1, 10 + intScreenW, 10 - 2000, 0))
+                  CallOn(f, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+                  Assert.Equal(intScreenW - f.Width + 30, f.Left)
+                  Assert.Equal(-70, f.Top)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J09_SkinsFollowTheFilesAndAreKept()
+        RunUI(Sub()
+                  NewWorkDir()
+                  Directory.CreateDirectory("Skin")
+                  Using bmp As New Drawing.Bitmap(150, 200)
+                      bmp.Save("Skin/skin02.png", Drawing.Imaging.ImageFormat.Png)
+                  End Using
+                  Dim f = StartMain()
+                  Assert.True(f.mnuSkin02.Enabled)
+                  Assert.False(f.mnuSkin01.Enabled)
+                  Assert.False(f.mnuSkin03.Enabled)
+                  Key(f, Keys.Control Or Keys.Down)
+                  Assert.True(f.mnuSkin02.Checked)
+                  f.Close()
+                  Assert.Contains("<intSkinID>2</intSkinID>", File.ReadAllText("Setting.xml"))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J10_ObakeSetsOpacityOfBothWindows()
+        RunUI(Sub()
+                  NewWorkDir()
+                  Dim f = StartMain()
+                  f.mnuBmenu.PerformClick()
+                  f.mnuObake.PerformClick()
+                  Dim o = MyProject.Forms.Obake
+                  o.TrackBar1.Value = 50
+                  o.TrackBar1_Scroll(o.TrackBar1, EventArgs.Empty)
+                  Assert.Equal(0.5, f.Opacity, 2)
+                  Assert.Equal(0.5, MyProject.Forms.bmenu.Opacity, 2)
+                  f.Close()
+                  Assert.Contains("<sukesuke>0.5</sukesuke>", File.ReadAllText("Setting.xml"))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J21_HelpOpensHelpChmInTheViewer()
+        RunUI(Sub()
+                  NewWorkDir()
+                  Assert.True(File.Exists(Path.Combine(strBinDir, "help.chm")))
+                  Dim strOut As String = Path.Combine(Environment.CurrentDirectory, "help.txt")
+                  Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", RecorderScript(strOut))
+                  Dim f = StartMain()
+                  f.mnuHelp.PerformClick()
+                  Assert.Equal("ヘルプを" & vbCrLf & "表示します♪", f.mainDispMess.Text)
+                  Assert.Contains("help.chm", WaitForFile(strOut))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J25_QuitEndsAndKeepsTheWindowState()
+        RunUI(Sub()
+                  NewWorkDir()
+                  Dim f = StartMain()
+                  f.Left = 123
+                  f.Top = 45
+                  f.mnuEnd.PerformClick()
+                  Pump(100)
+                  Assert.True(f.IsDisposed)
+                  Dim strXml As String = File.ReadAllText("Setting.xml")
+                  Assert.Contains("<DisplayLeft>123</DisplayLeft>", strXml)
+                  Assert.Contains("<DisplayTop>45</DisplayTop>", strXml)
               End Sub)
     End Sub
 End Class

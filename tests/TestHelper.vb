@@ -36,8 +36,8 @@ Public Module TestHelper
                       Catch ex As Exception
                           err = ex
                       Finally
-                          File.Delete(strClockFile)
-                          lngClockOffset = 0
+                          Environment.SetEnvironmentVariable("TZ", Nothing)
+                          TimeZoneInfo.ClearCachedData()
                           For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
                               f.Dispose()
                           Next
@@ -48,19 +48,27 @@ Public Module TestHelper
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
 
-    Private Const strClockFile As String = "/tmp/sealclock-faketime"
-    Private lngClockOffset As Long = 0
-
     ''' <summary>
-    ''' Sets the clock the program reads (test.runsettings) as an offset from the real time, so
-    ''' that it runs on from there.
+    ''' Moves the local clock that the program reads to dt's time of day, keeping the real
+    ''' seconds: a time zone of that offset, made with zic, becomes TZ.
     ''' </summary>
     Public Sub SetClock(ByVal dt As Date)
-        ' Written aside and moved in, so that libfaketime never reads a half-written file.
-        lngClockOffset += CLng((dt - Date.Now).TotalSeconds)
-        File.WriteAllText(strClockFile & ".new", lngClockOffset.ToString("+0;-0") & "s")
-        File.Delete(strClockFile)
-        File.Move(strClockFile & ".new", strClockFile)
+        Dim intMinutes As Integer = CInt(Math.Floor((dt - Date.UtcNow).TotalMinutes + 0.5))
+        ' Only the time of day counts: the offset is kept within the ±14 h a time zone may have.
+        intMinutes = ((intMinutes + 720) Mod 1440 + 1440) Mod 1440 - 720
+        Dim strDir As String = Path.Combine(Path.GetTempPath(), "sealclock_tz" & intMinutes)
+        Directory.CreateDirectory(strDir)
+        File.WriteAllText(Path.Combine(strDir, "src"), "Zone SealTest " & If(intMinutes < 0, "-", "") & (Math.Abs(intMinutes) \ 60) & ":" & (Math.Abs(intMinutes) Mod 60).ToString("00") & " - STT" & vbLf)
+        Process.Start("zic", "-d " & strDir & " " & Path.Combine(strDir, "src")).WaitForExit()
+        Environment.SetEnvironmentVariable("TZ", Path.Combine(strDir, "SealTest"))
+        TimeZoneInfo.ClearCachedData()
+    End Sub
+
+    ''' <summary>Pumps until the program's clock reads dt or later.</summary>
+    Public Sub PumpUntil(ByVal dt As Date)
+        Do While Date.Now < dt
+            Pump(100)
+        Loop
     End Sub
 
     ''' <summary>A new working folder with a copy of resource/, made current.</summary>
@@ -84,9 +92,33 @@ Public Module TestHelper
         Return f
     End Function
 
-    Private Sub CallOn(ByVal c As Control, ByVal strName As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(strName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
+    ''' <summary>Clicks a control through its own Click handler.</summary>
+    Public Sub Press(ByVal c As Control)
+        CallOn(c, "OnClick", EventArgs.Empty)
     End Sub
+
+    Public Sub CallOn(ByVal c As Control, ByVal strName As String, ByVal e As EventArgs, Optional ByVal t As Type = Nothing)
+        If t Is Nothing Then t = GetType(Control)
+        t.GetMethod(strName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+
+    ''' <summary>A script that records its arguments in strOut, for BROWSER and MONO_HELP_VIEWER.</summary>
+    Public Function RecorderScript(ByVal strOut As String) As String
+        Dim strScript As String = Path.Combine(Environment.CurrentDirectory, "record.sh")
+        File.WriteAllText(strScript, "#!/bin/sh" & vbLf & "echo ""$@"" >> '" & strOut & "'" & vbLf)
+        Process.Start("chmod", "+x " & strScript).WaitForExit()
+        Return strScript
+    End Function
+
+    ''' <summary>Waits until the file exists and returns its text.</summary>
+    Public Function WaitForFile(ByVal strFile As String) As String
+        Dim sw = Stopwatch.StartNew()
+        Do Until File.Exists(strFile) OrElse sw.ElapsedMilliseconds > 10000
+            Pump(50)
+        Loop
+        Pump(100)
+        Return File.ReadAllText(strFile)
+    End Function
 
     ''' <summary>Presses and releases a key through the form's own key handlers.</summary>
     Public Sub Key(ByVal c As Control, ByVal k As Keys)
