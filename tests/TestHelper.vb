@@ -97,9 +97,8 @@ Public Module TestHelper
         CallOn(c, "OnClick", EventArgs.Empty)
     End Sub
 
-    Public Sub CallOn(ByVal c As Control, ByVal strName As String, ByVal e As EventArgs, Optional ByVal t As Type = Nothing)
-        If t Is Nothing Then t = GetType(Control)
-        t.GetMethod(strName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
+    Public Sub CallOn(ByVal c As Control, ByVal strName As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(strName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 
     ''' <summary>A script that records its arguments in strOut, for BROWSER and MONO_HELP_VIEWER.</summary>
