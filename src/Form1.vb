@@ -558,9 +558,8 @@ Public Class Form1
             ' Fires while the current time is no earlier than the alarm and at most 5 seconds past
             ' it. The 5-second window keeps the alarm from being missed when a tick is late.
             ' Example: alarm 12:00:00 and clock 12:00:03 give Now=120003, IN=120000, OUT=115958,
-            ' so the alarm fires. Just after midnight OUT wraps to the previous day (OUT > Now), and
-            ' the window is then the times after OUT or up to Now.
-            If (intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT) Or (intAlarmOUT > intAlarmNow And (intAlarmNow >= intAlarmIN Or intAlarmIN >= intAlarmOUT)) Then
+            ' so the alarm fires.
+            If InAlarmWindow(intAlarmNow, intAlarmIN, intAlarmOUT) Then
                 'アラーム発動
                 flgAlarmAlert = True
 
@@ -640,7 +639,7 @@ Public Class Form1
             intAlarmIN = Format(intAlarmHH, "00") & Format(intAlarmMM, "00") & Format(intAlarmSS, "00")
             intAlarmOUT = Format(intAlarmMoveHH, "00") & Format(intAlarmMoveMM, "00") & Format(intAlarmMoveSS, "00")
 
-            If (intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT) Or (intAlarmOUT > intAlarmNow And (intAlarmNow >= intAlarmIN Or intAlarmIN >= intAlarmOUT)) Then
+            If InAlarmWindow(intAlarmNow, intAlarmIN, intAlarmOUT) Then
                 ' Clears the flag. Example: alarm 12:00:00 and clock 12:00:12 shift to 12:00:02,
                 ' which lies inside the window.
                 flgAlarmAlert = False
@@ -688,7 +687,7 @@ Public Class Form1
             intAlarmIN = Format(intAlarmHH, "00") & Format(intAlarmMM, "00") & Format(intAlarmSS, "00")
             intAlarmOUT = Format(intAlarmMoveHH, "00") & Format(intAlarmMoveMM, "00") & Format(intAlarmMoveSS, "00")
 
-            If (intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT) Or (intAlarmOUT > intAlarmNow And (intAlarmNow >= intAlarmIN Or intAlarmIN >= intAlarmOUT)) Then
+            If InAlarmWindow(intAlarmNow, intAlarmIN, intAlarmOUT) Then
                 flgTimeSignal = True
 
                 ' A failure while building the hourly message is swallowed so the chime sound
@@ -754,7 +753,7 @@ Public Class Form1
             intAlarmIN = Format(intAlarmHH, "00") & Format(intAlarmMM, "00") & Format(intAlarmSS, "00")
             intAlarmOUT = Format(intAlarmMoveHH, "00") & Format(intAlarmMoveMM, "00") & Format(intAlarmMoveSS, "00")
 
-            If (intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT) Or (intAlarmOUT > intAlarmNow And (intAlarmNow >= intAlarmIN Or intAlarmIN >= intAlarmOUT)) Then
+            If InAlarmWindow(intAlarmNow, intAlarmIN, intAlarmOUT) Then
                 LabelPropertyList(mainDispMess, -1)
                 flgTimeSignal = False
             End If
@@ -764,6 +763,17 @@ Public Class Form1
 
 
     End Sub
+
+    ''' <summary>
+    ''' True when IN lies between OUT and Now, all packed as HHMMSS. Just after midnight OUT wraps
+    ''' to the previous day (OUT > Now), and the window is then the times after OUT or up to Now.
+    ''' </summary>
+    Private Function InAlarmWindow(ByVal intAlarmNow As Integer, ByVal intAlarmIN As Integer, ByVal intAlarmOUT As Integer) As Boolean
+        If intAlarmOUT > intAlarmNow Then
+            Return intAlarmNow >= intAlarmIN Or intAlarmIN >= intAlarmOUT
+        End If
+        Return intAlarmNow >= intAlarmIN And intAlarmIN >= intAlarmOUT
+    End Function
 
     ''' <summary>
     ''' Only the first MouseDown of a drag records the grab point. MouseUp clears flgMove and the
