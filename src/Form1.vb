@@ -244,6 +244,13 @@ Public Class Form1
     End Sub
 
     Public Sub mnuEnd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEnd.Click
+        ' The tool windows close before this form, last opened first, while their Disposed
+        ' handlers can still reach it. The palette's open state is kept for the next start.
+        Dim flgBmenuOpen As Boolean = flgBmenu
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
+            If frm IsNot Me Then frm.Close()
+        Next
+        flgBmenu = flgBmenuOpen
         Application.Exit()
     End Sub
 

@@ -13,12 +13,15 @@ Public Class MainWindowTests
                   Assert.Equal(14, f.hasSoundResource.Count)
                   Assert.Matches("^\d\d:\d\d:\d\d$", f.timeDisp.Text)
                   f.mnuDateshow.PerformClick()
+                  f.Location = New Drawing.Point(150, 120)
                   f.Close()
                   Assert.Contains("<DateShow>true</DateShow>", File.ReadAllText("Setting.xml"))
                   Dim f2 = StartMain()
                   Assert.NotSame(f, f2)
                   Assert.True(f2.mnuDateshow.Checked)
                   Assert.NotEqual("", f2.DateDisp.Text)
+                  ' The window opens where it was left.
+                  Assert.Equal(New Drawing.Point(150, 120), f2.Location)
               End Sub)
     End Sub
 
@@ -302,12 +305,23 @@ Public Class MainWindowTests
                   Dim f = StartMain()
                   f.Left = 123
                   f.Top = 45
-                  f.mnuEnd.PerformClick()
+                  f.mnuBmenu.PerformClick()
+                  Dim b = MyProject.Forms.bmenu
+                  b.Location = New Drawing.Point(700, 300)
+                  f.mnuPetDB.PerformClick()
+                  f.mnuPenaCalc.PerformClick()
+                  ' 終了 from the palette's own menu.
+                  b.BmenuMnuEnd.PerformClick()
                   Pump(100)
+                  Assert.Empty(System.Windows.Forms.Application.OpenForms)
                   Assert.True(f.IsDisposed)
+                  Assert.True(b.IsDisposed)
+                  Assert.Same(f, MyProject.Forms.m_Form1)
                   Dim strXml As String = File.ReadAllText("Setting.xml")
                   Assert.Contains("<DisplayLeft>123</DisplayLeft>", strXml)
                   Assert.Contains("<DisplayTop>45</DisplayTop>", strXml)
+                  Assert.Contains("<bmenuDisplayLeft>700</bmenuDisplayLeft>", strXml)
+                  Assert.Contains("<flgBmenu>true</flgBmenu>", strXml)
               End Sub)
     End Sub
 End Class
