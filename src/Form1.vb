@@ -298,8 +298,9 @@ Public Class Form1
                 ChangeSkin(intSkin)
             ElseIf e.KeyCode = Keys.Up Then
                 Dim intSkinNext, intSkinMax, i, intSkin As Integer
-                intSkinNext = intSkinID - 1
-                intSkinMax = intSkinID - 10
+                ' The built-in skin (0) walks down from 10, as if it came after 10.
+                intSkinNext = If(intSkinID = 0, 11, intSkinID) - 1
+                intSkinMax = intSkinNext - 9
 
                 ' Same walk downward: from 2 it tries 1, then 10, 9, and so on.
                 For i = intSkinNext To intSkinMax Step -1
@@ -1298,7 +1299,7 @@ Public Class Form1
             Exit Sub
         End If
         If strLauncher(intLaunch) <> Nothing Then
-            System.Diagnostics.Process.Start(strLauncher(intLaunch))
+            OpenLauncherFile(strLauncher(intLaunch))
         End If
     End Sub
 
@@ -1655,7 +1656,7 @@ Public Class Form1
         intY = CInt(mousePoint.Y)
 
 
-        If intX >= 272 And intY >= 186 And intX <= 329 And intY <= 232 Then
+        If intX >= 282 And intY >= 186 And intX <= 339 And intY <= 232 Then
             DragToDrop(sender, e, 3)   'ボタン１
         End If
         If intX >= 282 And intY >= 232 And intX <= 315 And intY <= 270 Then
@@ -1715,9 +1716,21 @@ Public Class Form1
         ' File.Exists is False for folders and for URLs, so only existing files launch from the
         ' buttons.
         If System.IO.File.Exists(strLauncher(intLauncherID)) Then
-            System.Diagnostics.Process.Start(strLauncher(intLauncherID))
+            OpenLauncherFile(strLauncher(intLauncherID))
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Starts a program. Mono refuses to start any other file ("Access denied"), so that one is
+    ''' handed to the desktop's opener, as the shell does on Windows.
+    ''' </summary>
+    Private Sub OpenLauncherFile(ByVal strFile As String)
+        Try
+            System.Diagnostics.Process.Start(strFile)
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", """" & strFile & """")
+        End Try
     End Sub
 
     Private Sub DateDisp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateDisp.Click

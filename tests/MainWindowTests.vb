@@ -206,6 +206,27 @@ Public Class MainWindowTests
                   f = StartMain()
                   Key(f, Keys.Control Or Keys.D1)
                   WaitForFile(strOut)
+
+                  ' A document dropped on the right part of the drawn top button goes to the
+                  ' desktop's opener (a recorder named xdg-open on PATH), and the program runs on.
+                  Dim strDoc As String = Path.Combine(Environment.CurrentDirectory, "notes.txt")
+                  File.WriteAllText(strDoc, "")
+                  Dim strOpened As String = Path.Combine(Environment.CurrentDirectory, "opened.txt")
+                  Dim strPath As String = Environment.GetEnvironmentVariable("PATH")
+                  Dim strOpener As String = RecorderScript(strOpened)
+                  File.Move(strOpener, Path.Combine(Environment.CurrentDirectory, "xdg-open"))
+                  Environment.SetEnvironmentVariable("PATH", Environment.CurrentDirectory & ":" & strPath)
+                  Try
+                      Cursor.Position = f.PointToScreen(New Drawing.Point(335, 200))
+                      data = New DataObject(DataFormats.FileDrop, New String() {strDoc})
+                      CallOn(f, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                      ParkMouse()
+                      Key(f, Keys.Control Or Keys.D3)
+                      Assert.Equal(strDoc, WaitForFile(strOpened).Trim())
+                  Finally
+                      Environment.SetEnvironmentVariable("PATH", strPath)
+                  End Try
+                  Assert.False(f.IsDisposed)
               End Sub)
     End Sub
 
@@ -252,14 +273,23 @@ Public Class MainWindowTests
     Public Sub J09_SkinsFollowTheFilesAndAreKept()
         RunUI(Sub()
                   NewWorkDir()
+                  ' Ctrl+Up from the built-in skin with no skin files changes nothing.
+                  Dim f = StartMain()
+                  Key(f, Keys.Control Or Keys.Up)
+                  f.Close()
+                  Assert.Contains("<intSkinID>0</intSkinID>", File.ReadAllText("Setting.xml"))
                   Directory.CreateDirectory("Skin")
                   Using bmp As New Drawing.Bitmap(150, 200)
                       bmp.Save("Skin/skin02.png", Drawing.Imaging.ImageFormat.Png)
+                      bmp.Save("Skin/skin05.png", Drawing.Imaging.ImageFormat.Png)
                   End Using
-                  Dim f = StartMain()
+                  f = StartMain()
                   Assert.True(f.mnuSkin02.Enabled)
                   Assert.False(f.mnuSkin01.Enabled)
                   Assert.False(f.mnuSkin03.Enabled)
+                  ' Ctrl+Up from the built-in skin walks down from 10.
+                  Key(f, Keys.Control Or Keys.Up)
+                  Assert.True(f.mnuSkin05.Checked)
                   Key(f, Keys.Control Or Keys.Down)
                   Assert.True(f.mnuSkin02.Checked)
                   f.Close()
