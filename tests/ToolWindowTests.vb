@@ -174,6 +174,17 @@ Public Class ToolWindowTests
                   w.txtNtpServerUrl.Text = "127.0.0.1"
                   w.OK_Button.PerformClick()
                   Assert.Equal("127.0.0.1", f.strNtpUrl)
+                  ' ネットde時間あわせ: the clock stand-in prints the server's date and time.
+                  Dim swOut As New StringWriter
+                  Dim twOld As TextWriter = Console.Out
+                  Console.SetOut(swOut)
+                  Try
+                      Assert.Empty(AnswerMsgBox(Sub() f.mnuGetNTP.PerformClick()))
+                  Finally
+                      Console.SetOut(twOld)
+                  End Try
+                  Assert.Equal("時間の修正、" & vbCrLf & "完了しましたっ♪", f.mainDispMess.Text)
+                  Assert.Contains("system clock date: " & Format(Date.Now, "yyyy/MM/dd"), swOut.ToString())
                   ' Nothing answers on 127.0.0.2: the address is kept.
                   f.mnuNtpServer.PerformClick()
                   w = MyProject.Forms.ChangeNTPServer
