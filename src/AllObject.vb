@@ -269,7 +269,8 @@ Public Class AllObject
         DecryptFile(path, strPass)
 
         Dim objData As Object
-        path = path.Split(".")(0)
+        ' 復号化したファイルは".dat"を取った名前（フォルダ名の"."はそのまま）
+        path = System.IO.Path.ChangeExtension(path, Nothing)
 
 
         ' ファイルオブジェクト
@@ -280,13 +281,16 @@ Public Class AllObject
 
         bf.Binder = New VersionConverter
 
-        ' ファイルから読み込み
-        objData = bf.Deserialize(fs)
+        Try
+            ' ファイルから読み込み
+            objData = bf.Deserialize(fs)
 
-        ' クローズ
-        fs.Close()
+        Finally
+            ' クローズ（読めなかった時も復号化したファイルは残さない）
+            fs.Close()
 
-        File.Delete(path)
+            File.Delete(path)
+        End Try
 
         Return objData
     End Function
@@ -364,14 +368,22 @@ Public Class AllObject
         '復号化されたデータを格納するバッファ
         Dim readBin(bufferSize - 1) As Byte
         Dim readSize As Integer
-        Do
-            '読み込む
-            readSize = cs.Read(readBin, 0, readBin.Length)
-            '復号化されたデータを書き込む
-            If readSize > 0 Then
-                wfs.Write(readBin, 0, readSize)
-            End If
-        Loop While readSize > 0
+        Try
+            Do
+                '読み込む
+                readSize = cs.Read(readBin, 0, readBin.Length)
+                '復号化されたデータを書き込む
+                If readSize > 0 Then
+                    wfs.Write(readBin, 0, readSize)
+                End If
+            Loop While readSize > 0
+        Catch
+            '復号化できなかった時は閉じて、書きかけのファイルを消す
+            rfs.Close()
+            wfs.Close()
+            System.IO.File.Delete(outputFile)
+            Throw
+        End Try
 
         '閉じる
         cs.Close()

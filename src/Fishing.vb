@@ -408,7 +408,9 @@ Public Class Fishing
         ' Clone needs a rectangle inside the bitmap, so an empty or overfull height skips the
         ' overlay.
         If MeterAdd.Height > 0 And bmpBaitBar(2).Height >= MeterAdd.Height Then
-            g.DrawImage(bmpBaitBar(2).Clone(MeterAdd, Imaging.PixelFormat.DontCare), 10, 3)
+            Using bmpMeter As Bitmap = bmpBaitBar(2).Clone(MeterAdd, Imaging.PixelFormat.DontCare)
+                g.DrawImage(bmpMeter, 10, 3)
+            End Using
         End If
 
         g.DrawImage(FishBmpBase, 0, 0)
@@ -438,6 +440,7 @@ Public Class Fishing
 
         'リソースの解放
         g.Dispose()
+        bmp.Dispose()
     End Sub
 
     '数字ボタンON
@@ -453,7 +456,7 @@ Public Class Fishing
             Exit Sub
         End If
 
-        If intInput(3) = 3 And intDigit <> 3 And intNum <> 0 Then
+        If intInput(3) = 3 And intDigit <> 3 And intNum <> 0 And intNum < 10 Then
             Exit Sub
         End If
 
@@ -485,6 +488,11 @@ Public Class Fishing
             intDigit = 3
 
             lblResult.Text = intInput(3).ToString & intInput(2).ToString & intInput(1).ToString & "個"
+            ' Back at the hundreds place: only 0 to 3 look usable.
+            For i As Integer = 1 To 9
+                imgButton(i) = (i <= 3)
+            Next
+            DrawLoopImage()
         End If
 
         ' Every accepted key plays this sound, including Enter after its own submit sound.
@@ -560,12 +568,15 @@ Public Class Fishing
     End Sub
 
     Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+        ' After a run has ended the button is still enabled; the timer interval is stale then, and
+        ' the entered count stays.
+        If Form1.swcFishing.IsRunning = False Then Exit Sub
         Dim intInterval As Integer = CInt((Form1.tmrFishing.Interval - Form1.swcFishing.ElapsedMilliseconds) \ 10)
 
         If Form1.flgFishhook = True Then
-            ' With the hook the remainder always rounds up and is then doubled, so the count can
-            ' only come back even.
-            Form1.intFishing = (((intInterval / 100) \ intOnesTime) + 1) * 2
+            ' With the hook a partly used 90 s block counts whole, as below, and is then doubled, so
+            ' the count can only come back even.
+            Form1.intFishing = (((intInterval / 100) \ intOnesTime) + IIf(CInt(intInterval / 100) Mod intOnesTime = 0, 0, 1)) * 2
         Else
             ' Without the hook, an exact multiple of 90 s is not rounded up: 180 s left gives 2
             ' baits, 181 s gives 3.
@@ -598,10 +609,10 @@ Public Class Fishing
             End If
         Else
             ' When idle, the value passed in is the full duration for the entered count, and the
-            ' hook halves it for display.
+            ' hook halves it for display, an odd count rounded up to even first as Start does.
             intBait = Form1.intFishing
             If Form1.flgFishhook = True Then
-                intMillisecond = intMillisecond / 2
+                intMillisecond = (intMillisecond + (Form1.intFishing Mod 2) * intOnesTime * 1000) / 2
             End If
         End If
 

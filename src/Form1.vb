@@ -335,10 +335,11 @@ Public Class Form1
         'リソースなかったら無理なので終わります
         If hasImageResource.Count = 0 Or hasSoundResource.Count = 0 Then
             ' Set before Application.Exit so the Disposed handler skips saving. Exit does not
-            ' return from Load, so the lines below still run.
+            ' return from Load, so Exit Sub follows: the lines below need the resources.
             flgEmergency = True
             MsgBox("起動に失敗しました。。。" & vbCrLf & "リソースファイルが不正なのです。" & vbCrLf & "インストールし直してくださいまし。")
             Application.Exit()
+            Exit Sub
         End If
 
         BodyBitmap = hasImageResource("skin_default").Obj
@@ -1406,6 +1407,8 @@ Public Class Form1
             g2.DrawImage(txtLabelPetTimer, 289, 169)
             fontLabelPetTimer.Dispose()
             g.Dispose()
+            g2.Dispose()
+            txtLabelPetTimer.Dispose()
         End If
     End Sub
 
@@ -1443,10 +1446,11 @@ Public Class Form1
 
     Private Sub mnuPetoff_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPetoff.Click 'タイマーのPetoff
         ' Turning the pet timer off stops a running countdown. It is not restarted when the timer
-        ' is turned back on.
+        ' is turned back on, and the next press starts it.
         If swcPet.IsRunning = True Then
             tmrPet.Stop()
             swcPet.Stop()
+            flgTimer = False
             If flgPetTimerDisp = True Then
                 Refresh()
             End If
@@ -1847,8 +1851,11 @@ Public Class Form1
         End If
 
         intSkinID = SkinID
-        ' BodyBitmap gets its own copy, so the loaded skin in aryBodyBitmap stays separate.
+        ' BodyBitmap gets its own copy, so the loaded skin in aryBodyBitmap stays separate. The
+        ' previous copy is released; the built-in skin_default stays in hasImageResource.
+        Dim bmpOld As Bitmap = BodyBitmap
         BodyBitmap = New Bitmap(aryBodyBitmap(intSkinID))
+        If bmpOld IsNot hasImageResource("skin_default").Obj Then bmpOld.Dispose()
 
 
         Dim i As Integer

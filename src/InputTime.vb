@@ -320,15 +320,19 @@ Public Class InputTime
     End Sub
 
     ''' <summary>
-    ''' Paints the background with CreateGraphics. Such drawing is not kept, so any later repaint of
-    ''' the form clears it. Refresh runs first so a pending repaint does not wipe the image straight
-    ''' after.
+    ''' Paints the background with CreateGraphics. Such drawing is not kept, so InputTime_Paint draws
+    ''' it again on every later repaint. Refresh runs first so a pending repaint does not wipe the
+    ''' image straight after.
     ''' </summary>
     Private Sub DrawLoopImage()
         Me.Refresh()
         Dim LoopGra As Graphics = Me.CreateGraphics()
         LoopGra.DrawImage(InputBmpBase, 0, 0)
         LoopGra.Dispose()
+    End Sub
+
+    Private Sub InputTime_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        e.Graphics.DrawImage(InputBmpBase, 0, 0)
     End Sub
 
     Private Sub putDisplay()
@@ -431,7 +435,7 @@ Public Class InputTime
                     intInput(4) = 0
                     ' The cursor position is not reset. The next blink tick redraws the label from
                     ' these values.
-                    intInput(3) = 4
+                    intInput(3) = 0
                     intInput(2) = 0
                     intInput(1) = 0
                     '入力記録をオールクリアーにする

@@ -211,6 +211,7 @@ Public Class ItemInfo
         '後始末
         g_form.Dispose()
         g.Dispose()
+        bmp.Dispose()
 
     End Sub
 
@@ -495,9 +496,9 @@ Public Class ItemInfo
                 lstItem.Items.Add(reader("ITEM_NAME"))
 
                 ' Names are the keys for looking up IDs, because the list box holds only names.
-                ' Hashtable.Add throws on a duplicate name. The catch below then ends the loop, so
-                ' the duplicate name stays listed but no later rows are loaded.
-                hasItemId.Add(reader("ITEM_NAME"), reader("ITEM_ID"))
+                ' A repeated name is listed again and its key takes the later ID, so the rows
+                ' after it still load.
+                hasItemId(reader("ITEM_NAME")) = reader("ITEM_ID")
 
                 intCount += 1
 
@@ -575,8 +576,6 @@ Public Class ItemInfo
                 strExplain &= "    <td class='sellcolor1' colspan='3'>" & reader("NOTE") & "</td>"
                 strExplain &= "  </tr>"
                 strExplain &= "</table>"
-                strExplain &= "</body>"
-                strExplain &= "</html>"
 
             End If
 
@@ -680,9 +679,6 @@ Public Class ItemInfo
 
         End Try
 
-        strExplain &= "</body>" & vbCrLf
-        strExplain &= "</html>"
-
         Return strExplain
 
     End Function
@@ -747,9 +743,6 @@ Public Class ItemInfo
             Console.WriteLine(ex.ToString())
 
         End Try
-
-        strExplain &= "</body>" & vbCrLf
-        strExplain &= "</html>"
 
         Return strExplain
 
@@ -821,9 +814,6 @@ Public Class ItemInfo
             Console.WriteLine(ex.ToString())
 
         End Try
-
-        strExplain &= "</body>" & vbCrLf
-        strExplain &= "</html>"
 
         Return strExplain
 
@@ -901,9 +891,6 @@ Public Class ItemInfo
         End Try
 
 
-        strExplain &= "</body>" & vbCrLf
-        strExplain &= "</html>"
-
         Return strExplain
 
     End Function
@@ -971,9 +958,6 @@ Public Class ItemInfo
             Console.WriteLine(ex.ToString())
 
         End Try
-
-        strExplain &= "</body>" & vbCrLf
-        strExplain &= "</html>"
 
         Return strExplain
 

@@ -72,6 +72,7 @@ Public Class Obake
         myGraphics.DrawImage(bmp, 0, 0)
         myGraphics.Dispose()
         g.Dispose()
+        bmp.Dispose()
     End Sub
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picClose.Click
         'SEをならす

@@ -514,7 +514,9 @@ Public Class PetBag
         ' Clone cannot take a rectangle outside the bitmap, so the overlay is drawn only while the
         ' height fits it.
         If rect.Height > 0 And bmpBaitBar(2).Height >= rect.Height Then
-            g.DrawImage(bmpBaitBar(2).Clone(rect, System.Drawing.Imaging.PixelFormat.DontCare), 415, 100)
+            Using bmpBar As Drawing.Bitmap = bmpBaitBar(2).Clone(rect, System.Drawing.Imaging.PixelFormat.DontCare)
+                g.DrawImage(bmpBar, 415, 100)
+            End Using
         End If
 
         'Button For Loop
@@ -571,7 +573,7 @@ Public Class PetBag
         If intDigit = 3 And intNum >= 4 And intNum <= 9 Then Exit Sub
         ' Once the hundreds digit is 3 only zeros follow, so keypad entry tops out at 300 baits,
         ' 15 hours.
-        If intInput(3) = 3 And intDigit <> 3 And intNum <> 0 Then Exit Sub
+        If intInput(3) = 3 And intDigit <> 3 And intNum <> 0 And intNum < 10 Then Exit Sub
 
         If intNum < 10 Then
             Call InputNum(intNum)
@@ -597,6 +599,11 @@ Public Class PetBag
                     intInput(1) = 0
                     intDigit = 3
                     lblResult.Text = intInput(3).ToString & intInput(2).ToString & intInput(1).ToString & "個"
+                    ' Back at the hundreds place: only 0 to 3 look usable.
+                    For i As Integer = 1 To 9
+                        imgButton(i) = (i <= 3)
+                    Next
+                    Call DrawLoopImage()
 
             End Select
         End If
@@ -640,6 +647,8 @@ Public Class PetBag
         Call DrawLoopImage()
     End Sub
     Private Sub btnStart_Click()
+        ' A run in progress (also one found on reopening) keeps its timer and stopwatch.
+        If Form1.swcPetBag.IsRunning Then Exit Sub
         ' A zero count would set a zero timer interval, so it is refused here before use.
         If Form1.intPetBag = 0 Then
             MsgBox("餌がセットされていませんよー")
@@ -667,6 +676,8 @@ Public Class PetBag
 
     Private Sub btnStop_Click()
         Dim nokoriTime As Integer = 0
+        ' With no run in progress the timer interval is stale, and the entered count stays.
+        If Form1.swcPetBag.IsRunning = False Then Exit Sub
 
         ' Read the remaining time before Stop and Reset below, since Reset sets
         ' ElapsedMilliseconds back to zero. The value is in hundredths of a second.

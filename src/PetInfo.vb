@@ -230,9 +230,9 @@ Public Class PetInfo
             While reader.Read()
                 lstPetFrom.Items.Add(reader.Item("PET_NAME"))
                 ' Names are the keys because the ListBox holds only names, and SelectedItem is
-                ' looked up here later. Names in one list must be distinct: a repeated name makes
-                ' Add throw, and the Catch below then skips rebuilding every tab.
-                hasFromId.Add(reader.Item("PET_NAME"), reader.Item("PET_ID"))
+                ' looked up here later. A repeated name is listed again and its key takes the
+                ' later ID, so the rest of the list and every tab are still built.
+                hasFromId(reader.Item("PET_NAME")) = reader.Item("PET_ID")
                 i = i + 1
             End While
             ' With no predecessor, the list gets a "クリア" entry mapped to 0, so picking it returns
@@ -302,7 +302,7 @@ Public Class PetInfo
             reader = command1.ExecuteReader()
             While reader.Read()
                 lstPetTo.Items.Add(reader.Item("PET_NAME"))
-                hasToId.Add(reader.Item("PET_NAME"), reader.Item("PET_ID"))
+                hasToId(reader.Item("PET_NAME")) = reader.Item("PET_ID")
                 i = i + 1
             End While
             reader.Close()

@@ -45,9 +45,8 @@ Public Class ReadRSS
 		For i = 0 To r.Count - 1
 			temp = r(i)
 			If strProject = temp("title") Then
-				' Drops the first 10 characters; a shorter subject throws here, with no
-				' handler.
-				strTempVersion = temp("subject").Substring(10)
+				' Drops the first 10 characters; a missing or shorter subject gives "".
+				strTempVersion = Mid(Convert.ToString(temp("subject")), 11)
 				Exit For
 			End If
 		Next

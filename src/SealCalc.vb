@@ -75,18 +75,20 @@ Public Class SealCalc
                     intResult = intResult * intInput
                 Case 4
                     ' Decimal division keeps the fraction in intResult. Only the whole-number
-                    ' display format hides it.
-                    intResult = intResult / intInput
+                    ' display format hides it. Dividing by zero has no result and shows the error
+                    ' below.
+                    If intInput = 0 Then intResult = Decimal.MaxValue Else intResult = intResult / intInput
             End Select
             '入力数値は初期化
             intInput = 0
         End If
         '演算結果が15桁超えてたらエラー表示
-        If (intResult > 999999999999999D) Then
+        If (Math.Abs(intResult) > 999999999999999D) Then
             ' A smaller font lets the message fit the 158-pixel label. InputNum restores the bold
-            ' font on the next digit.
+            ' font on the next digit. The result is cleared, so the next operation cannot overflow.
             Me.lblResult.Font = New Font("ＭＳ Ｐゴシック", 8.25, FontStyle.Regular)
             Me.lblResult.Text = "エラー:計算結果が15桁以上"
+            intResult = 0
         Else
             'ラベルに結果表示
             Me.lblResult.Text = String.Format("{0,13:#,##0}", intResult)
@@ -351,6 +353,11 @@ Public Class SealCalc
         g.DrawImage(CalcBmpBase, 0, 0)                   'background seted
 
         g.Dispose()
+    End Sub
+
+    Private Sub SealCalc_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        ' A repaint (the window uncovered or moved) would clear the base image, so it is drawn again.
+        e.Graphics.DrawImage(CalcBmpBase, 0, 0)
     End Sub
 #End Region
 

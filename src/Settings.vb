@@ -509,12 +509,13 @@ Public Class Settings
             ' The relative name resolves against the current working folder, not the program
             ' folder. Reading and writing must run with the same working folder to see the same
             ' file.
-            Dim fs2 As New FileStream("Setting.xml", FileMode.Open)
-            ' XmlSerializer builds the result with the parameterless constructor and then sets
-            ' only the elements found in the file. Settings missing from an older file keep the
-            ' constructor defaults rather than zero or Nothing.
-            ret = CType(xs.Deserialize(fs2), Settings)
-            fs2.Close()
+            ' Using closes the file also when the XML cannot be read.
+            Using fs2 As New FileStream("Setting.xml", FileMode.Open)
+                ' XmlSerializer builds the result with the parameterless constructor and then sets
+                ' only the elements found in the file. Settings missing from an older file keep the
+                ' constructor defaults rather than zero or Nothing.
+                ret = CType(xs.Deserialize(fs2), Settings)
+            End Using
 
         Catch
 

@@ -458,7 +458,7 @@ Partial Class SoundChange
         '
         'btnTimerAlarmAlarmPlay
         '
-        Me.btnTimerAlarmAlarmPlay.Location = New System.Drawing.Point(177, 9)
+        Me.btnTimerAlarmAlarmPlay.Location = New System.Drawing.Point(177, 51)
         Me.btnTimerAlarmAlarmPlay.Name = "btnTimerAlarmAlarmPlay"
         Me.btnTimerAlarmAlarmPlay.Size = New System.Drawing.Size(49, 20)
         Me.btnTimerAlarmAlarmPlay.TabIndex = 22
@@ -467,7 +467,7 @@ Partial Class SoundChange
         '
         'btnTimerAlarmStartStopPlay
         '
-        Me.btnTimerAlarmStartStopPlay.Location = New System.Drawing.Point(177, 51)
+        Me.btnTimerAlarmStartStopPlay.Location = New System.Drawing.Point(177, 9)
         Me.btnTimerAlarmStartStopPlay.Name = "btnTimerAlarmStartStopPlay"
         Me.btnTimerAlarmStartStopPlay.Size = New System.Drawing.Size(49, 20)
         Me.btnTimerAlarmStartStopPlay.TabIndex = 21
@@ -476,7 +476,7 @@ Partial Class SoundChange
         '
         'btnTimerAlarmAlarmReset
         '
-        Me.btnTimerAlarmAlarmReset.Location = New System.Drawing.Point(232, 9)
+        Me.btnTimerAlarmAlarmReset.Location = New System.Drawing.Point(232, 51)
         Me.btnTimerAlarmAlarmReset.Name = "btnTimerAlarmAlarmReset"
         Me.btnTimerAlarmAlarmReset.Size = New System.Drawing.Size(49, 20)
         Me.btnTimerAlarmAlarmReset.TabIndex = 20
@@ -485,7 +485,7 @@ Partial Class SoundChange
         '
         'btnTimerAlarmAlarmChange
         '
-        Me.btnTimerAlarmAlarmChange.Location = New System.Drawing.Point(287, 9)
+        Me.btnTimerAlarmAlarmChange.Location = New System.Drawing.Point(287, 51)
         Me.btnTimerAlarmAlarmChange.Name = "btnTimerAlarmAlarmChange"
         Me.btnTimerAlarmAlarmChange.Size = New System.Drawing.Size(49, 20)
         Me.btnTimerAlarmAlarmChange.TabIndex = 19
@@ -494,7 +494,7 @@ Partial Class SoundChange
         '
         'btnTimerAlarmStartStopReset
         '
-        Me.btnTimerAlarmStartStopReset.Location = New System.Drawing.Point(232, 51)
+        Me.btnTimerAlarmStartStopReset.Location = New System.Drawing.Point(232, 9)
         Me.btnTimerAlarmStartStopReset.Name = "btnTimerAlarmStartStopReset"
         Me.btnTimerAlarmStartStopReset.Size = New System.Drawing.Size(49, 20)
         Me.btnTimerAlarmStartStopReset.TabIndex = 18
@@ -503,7 +503,7 @@ Partial Class SoundChange
         '
         'btnTimerAlarmStartStopChange
         '
-        Me.btnTimerAlarmStartStopChange.Location = New System.Drawing.Point(287, 51)
+        Me.btnTimerAlarmStartStopChange.Location = New System.Drawing.Point(287, 9)
         Me.btnTimerAlarmStartStopChange.Name = "btnTimerAlarmStartStopChange"
         Me.btnTimerAlarmStartStopChange.Size = New System.Drawing.Size(49, 20)
         Me.btnTimerAlarmStartStopChange.TabIndex = 17

@@ -115,14 +115,14 @@ Public Class SoundChange
 
     Private Sub btnTimerAlarmStartStopReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimerAlarmStartStopReset.Click
 
-        Form1.strSoundUAlarm = ""
+        Form1.strSoundUPet = ""
         DisplayReset()
 
     End Sub
 
     Private Sub btnTimerAlarmAlarmReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimerAlarmAlarmReset.Click
 
-        Form1.strSoundUPet = ""
+        Form1.strSoundUAlarm = ""
         DisplayReset()
 
     End Sub
@@ -239,7 +239,7 @@ Public Class SoundChange
 
         ofdSound.FileName = ""
         If ofdSound.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Form1.strSoundUAlarm = ofdSound.FileName
+            Form1.strSoundUPet = ofdSound.FileName
         End If
         DisplayReset()
 
@@ -249,7 +249,7 @@ Public Class SoundChange
 
         ofdSound.FileName = ""
         If ofdSound.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Form1.strSoundUPet = ofdSound.FileName
+            Form1.strSoundUAlarm = ofdSound.FileName
         End If
         DisplayReset()
 
@@ -345,11 +345,11 @@ Public Class SoundChange
     End Sub
 
     Private Sub btnTimerAlarmStartStopPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimerAlarmStartStopPlay.Click
-        Form1.PlaySound("SoundAlarm")
+        Form1.PlaySound("SoundPet")
     End Sub
 
     Private Sub btnTimerAlarmAlarmPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimerAlarmAlarmPlay.Click
-        Form1.PlaySound("SoundPet")
+        Form1.PlaySound("SoundAlarm")
     End Sub
 
     Private Sub btnTimerTimeSignalPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimerTimeSignalPlay.Click

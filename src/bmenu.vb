@@ -173,6 +173,7 @@ Public Class bmenu
 
         bmenuGraph.Dispose()        'イメージの解放
         bmenuBufferGraphics.Dispose()
+        bmenuBuffer.Dispose()
     End Sub
 
 #End Region

@@ -154,6 +154,10 @@ Public Class DatabaseTests
                   For Each strPart In {"きのこ", "2000", "キノコ虫", "150", "40", "ピヨ", "森の奥"}
                       Assert.Contains(strPart, strPage)
                   Next
+                  ' Two items of one name: both listed, and the items after them too.
+                  Sql("INSERT INTO I_ITEM_BASE VALUES (6, 'あかい実', 1200, 600, '', 9, 234, 0)")
+                  ii.txtMaterial.Text = ""
+                  Assert.Equal("あかい実,あかい実,いしころ,きのこ,薬草", Items(ii.lstItem))
               End Sub)
     End Sub
 

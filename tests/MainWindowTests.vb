@@ -107,6 +107,12 @@ Public Class MainWindowTests
                   Pump(30)
                   Assert.Equal(90, f.tmrown)
                   Assert.Equal(0, f.intInputTimerStatus)
+                  ' Delete clears every digit.
+                  f.mnuTimerNini.PerformClick()
+                  it = MyProject.Forms.InputTime
+                  Key(it, Keys.Delete)
+                  Key(it, Keys.Enter)
+                  Assert.Equal(0, f.tmrown)
               End Sub)
     End Sub
 

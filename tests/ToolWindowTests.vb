@@ -70,6 +70,19 @@ Public Class ToolWindowTests
                   Assert.False(f.tmrPetBag.Enabled)
                   ' The bag's own custom sound was asked for (its player, winmm, is missing here).
                   Assert.Contains("winmm", File.ReadAllText("log.txt"))
+                  ' Stop with no run in progress keeps a newly entered count.
+                  For Each k In {Keys.D0, Keys.D0, Keys.D2, Keys.Enter}
+                      Key(pb, k)
+                  Next
+                  ClickAt(pb, 350, 160)
+                  Assert.Equal(2, f.intPetBag)
+                  ' Start on a panel reopened mid-run keeps the run's timer.
+                  ClickAt(pb, 350, 120)
+                  Assert.Equal(360000, f.tmrPetBag.Interval)
+                  pb.Close()
+                  f.mnuPetBentoCalc.PerformClick()
+                  ClickAt(MyProject.Forms.PetBag, 350, 120)
+                  Assert.Equal(360000, f.tmrPetBag.Interval)
               End Sub)
     End Sub
 
@@ -94,6 +107,17 @@ Public Class ToolWindowTests
                   Assert.Equal("12", c.lblResult.Text.Trim())
                   Key(c, Keys.Delete)
                   Assert.Equal("0", c.lblResult.Text.Trim())
+                  ' Division by zero and results of 15 digits or more show the error; the huge
+                  ' result is not kept for the next operation.
+                  For Each k In {Keys.D5, Keys.Divide, Keys.D0, Keys.Return}
+                      Key(c, k)
+                  Next
+                  Assert.StartsWith("エラー", c.lblResult.Text)
+                  Dim nines = Enumerable.Repeat(Keys.D9, 12)
+                  For Each k In nines.Concat({Keys.Multiply}).Concat(nines).Concat({Keys.Return, Keys.Multiply}).Concat(nines).Concat({Keys.Return})
+                      Key(c, k)
+                  Next
+                  Assert.Equal("0", c.lblResult.Text.Trim())
               End Sub)
     End Sub
 
@@ -108,20 +132,31 @@ Public Class ToolWindowTests
                   Dim f = StartMain()
                   f.mnuSoundChange.PerformClick()
                   Dim sc = MyProject.Forms.SoundChange
+                  ' Each row's buttons sit above its label: スタート・ストップ, then アラーム.
+                  For Each b In {sc.btnTimerAlarmStartStopPlay, sc.btnTimerAlarmStartStopReset, sc.btnTimerAlarmStartStopChange}
+                      Assert.InRange(b.Top, 0, sc.lblTimerAlarmStartStop.Top)
+                  Next
+                  For Each b In {sc.btnTimerAlarmAlarmPlay, sc.btnTimerAlarmAlarmReset, sc.btnTimerAlarmAlarmChange}
+                      Assert.InRange(b.Top, sc.lblTimerAlarmStartStop.Top, sc.lblTimerAlarmAlarm.Top)
+                  Next
                   ' Top row: the pet timer's スタート・ストップ.
-                  AnswerFileDialog(strPet, Sub() Press(sc.btnTimerAlarmAlarmChange))
+                  AnswerFileDialog(strPet, Sub() Press(sc.btnTimerAlarmStartStopChange))
                   Assert.Equal(strPet, f.strSoundUPet)
                   Assert.EndsWith("pet.wav", sc.lblTimerAlarmStartStop.Text)
                   Assert.Equal("", f.strSoundUAlarm)
+                  ' Its preview plays that custom sound (its player, winmm, is missing here).
+                  File.WriteAllText("log.txt", "")
+                  Press(sc.btnTimerAlarmStartStopPlay)
+                  Assert.Contains("winmm", File.ReadAllText("log.txt"))
                   ' Second row: アラーム.
-                  AnswerFileDialog(strAlarm, Sub() Press(sc.btnTimerAlarmStartStopChange))
+                  AnswerFileDialog(strAlarm, Sub() Press(sc.btnTimerAlarmAlarmChange))
                   Assert.Equal(strAlarm, f.strSoundUAlarm)
                   Assert.EndsWith("alarm.wav", sc.lblTimerAlarmAlarm.Text)
                   Assert.Equal(strPet, f.strSoundUPet)
-                  Press(sc.btnTimerAlarmAlarmReset)
+                  Press(sc.btnTimerAlarmStartStopReset)
                   Assert.Equal("", f.strSoundUPet)
                   Assert.Equal("Default", sc.lblTimerAlarmStartStop.Text)
-                  Press(sc.btnTimerAlarmStartStopReset)
+                  Press(sc.btnTimerAlarmAlarmReset)
                   Assert.Equal("", f.strSoundUAlarm)
                   ' The lunch bag's end sound is kept across a restart.
                   AnswerFileDialog(strAlarm, Sub() Press(sc.btnPetBagStopChange))
