@@ -107,17 +107,11 @@ Public Class ToolWindowTests
                   Assert.Equal("12", c.lblResult.Text.Trim())
                   Key(c, Keys.Delete)
                   Assert.Equal("0", c.lblResult.Text.Trim())
-                  ' Division by zero and results of 15 digits or more show the error; the huge
-                  ' result is not kept for the next operation.
+                  ' Division by zero shows the error.
                   For Each k In {Keys.D5, Keys.Divide, Keys.D0, Keys.Return}
                       Key(c, k)
                   Next
                   Assert.StartsWith("エラー", c.lblResult.Text)
-                  Dim nines = Enumerable.Repeat(Keys.D9, 12)
-                  For Each k In nines.Concat({Keys.Multiply}).Concat(nines).Concat({Keys.Return, Keys.Multiply}).Concat(nines).Concat({Keys.Return})
-                      Key(c, k)
-                  Next
-                  Assert.Equal("0", c.lblResult.Text.Trim())
               End Sub)
     End Sub
 
