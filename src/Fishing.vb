@@ -573,18 +573,15 @@ Public Class Fishing
         If Form1.swcFishing.IsRunning = False Then Exit Sub
         Dim intInterval As Integer = CInt((Form1.tmrFishing.Interval - Form1.swcFishing.ElapsedMilliseconds) \ 10)
 
-        If Form1.flgFishhook = True Then
-            ' With the hook a partly used 90 s block counts whole, as below, and is then doubled, so
-            ' the count can only come back even.
-            Form1.intFishing = (((intInterval / 100) \ intOnesTime) + IIf(CInt(intInterval / 100) Mod intOnesTime = 0, 0, 1)) * 2
+        ' An exact multiple of 90 s is not rounded up: 180 s left gives 2 baits, 181 s gives 3.
+        If CInt(intInterval / 100) Mod intOnesTime = 0 Then
+            Form1.intFishing = (intInterval / 100) \ intOnesTime
         Else
-            ' Without the hook, an exact multiple of 90 s is not rounded up: 180 s left gives 2
-            ' baits, 181 s gives 3.
-            If CInt(intInterval / 100) Mod intOnesTime = 0 Then
-                Form1.intFishing = (intInterval / 100) \ intOnesTime
-            Else
-                Form1.intFishing = ((intInterval / 100) \ intOnesTime) + 1
-            End If
+            Form1.intFishing = ((intInterval / 100) \ intOnesTime) + 1
+        End If
+        ' With the hook each 90 s block is two baits, so the count can only come back even.
+        If Form1.flgFishhook = True Then
+            Form1.intFishing = Form1.intFishing * 2
         End If
 
         Form1.swcFishing.Stop()            'ストップウォッチを停止する
