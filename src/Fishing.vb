@@ -478,7 +478,12 @@ Public Class Fishing
             'disp現在残り個数
             PutDisp(Form1.intFishing * 1000 * intOnesTime)
 
+            ' Back at the hundreds place: only 0 to 3 look usable.
             intDigit = 3
+            For i As Integer = 1 To 9
+                imgButton(i) = (i <= 3)
+            Next
+            DrawLoopImage()
             btnStart.Enabled = True
         ElseIf intNum = 16 Then
             'キー Delete

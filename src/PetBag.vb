@@ -589,8 +589,13 @@ Public Class PetBag
                     Form1.intPetBag = tmp
                     Form1.PlaySound(Form1.strSoundInputSubmit)
                     Call PutDisp(Form1.intPetBag * 1000 * intOnesTime)
-                    ' The next digit typed starts again at the hundreds place.
+                    ' The next digit typed starts again at the hundreds place, where only 0 to 3
+                    ' look usable.
                     intDigit = 3
+                    For i As Integer = 1 To 9
+                        imgButton(i) = (i <= 3)
+                    Next
+                    Call DrawLoopImage()
                     flgStartButton = True
                 Case 16
                     'クリアボタン
