@@ -102,7 +102,7 @@ Public Class Fishing
         Call DrawLoopImage()
     End Sub
 
-    Private Sub SealFish_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Fishing_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Number-row and keypad digits both map to button codes 0-9.
         If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then
             ButtonOn(e.KeyCode - Keys.NumPad0)
@@ -122,7 +122,7 @@ Public Class Fishing
         End Select
     End Sub
 
-    Private Sub SealFish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub Fishing_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then
             ' Mirrors the ButtonOn guard for hundreds digits 4-9.
             If intDigit = 3 And e.KeyCode - Keys.NumPad0 >= 4 And e.KeyCode - Keys.NumPad0 <= 9 Then
@@ -148,7 +148,7 @@ Public Class Fishing
         End Select
     End Sub
 
-    Private Sub SealFish_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fishing_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Visible = False
 
         'ボタン
@@ -255,7 +255,7 @@ Public Class Fishing
         tmrDisp.Start()                    'ディスプレイの更新を開始
     End Sub
 
-    Private Sub Fish_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+    Private Sub Fishing_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         Dim p1 As Point
         Dim p2 As Point = Control.MousePosition 'スクリーン座標に変換
         p1 = Me.PointToClient(p2)
@@ -299,7 +299,7 @@ Public Class Fishing
         End If
     End Sub
 
-    Private Sub SealFish_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub Fishing_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         Dim p1 As Point
         Dim p2 As Point = Control.MousePosition 'スクリーン座標に変換
         p1 = Me.PointToClient(p2)
@@ -344,7 +344,7 @@ Public Class Fishing
         End If
     End Sub
 
-    Private Sub SealFish_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
+    Private Sub Fishing_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         Dim p1 As Point
         Dim p2 As Point = Control.MousePosition 'スクリーン座標に変換
         p1 = Me.PointToClient(p2)

@@ -77,7 +77,7 @@ Public Class InputTime
 
     End Sub
 
-    Private Sub SealCalc_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub InputTime_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         '数字入力から
         If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then
@@ -113,7 +113,7 @@ Public Class InputTime
 
     End Sub
 
-    Private Sub SealCalc_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub InputTime_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
 
         '数字入力から
         If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then
@@ -152,7 +152,7 @@ Public Class InputTime
 
     End Sub
 
-    Private Sub SealCalc_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InputTime_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Hidden while images and digits are set up, then shown once the window is borderless.
         Me.Visible = False
         'ボタンイメージの読み込み
@@ -277,7 +277,7 @@ Public Class InputTime
     ''' <summary>
     ''' The grab point inside the form is taken only on the first press of a drag.
     ''' </summary>
-    Private Sub Calc_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+    Private Sub InputTime_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         '移動可に状態をセット
         If CalcflgMove = False Then
             'クリック位置を記録
@@ -287,7 +287,7 @@ Public Class InputTime
         CalcflgMove = True
     End Sub
 
-    Private Sub SealCalc_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub InputTime_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
 
         'フォームを移動可能な場合のみ処理
         If CalcflgMove = True Then
@@ -299,7 +299,7 @@ Public Class InputTime
 
     End Sub
 
-    Private Sub SealCalc_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
+    Private Sub InputTime_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseUp
         'はみ出しチェック
         If CalcflgMove = True Then
             ' Clamps against the base image size and the primary screen bounds read when the form

@@ -38,7 +38,7 @@ Public Class ItemInfo
     Dim bmpSTabImage(5) As Bitmap
     Dim bmpSTabImageOn(5) As Bitmap
 
-    Private Sub PetInfo_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub ItemInfo_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Form1.PlaySound(Form1.strSoundWindowClose)
         ' The -1 argument is passed to the main window on close, together with the close sound.
         Form1.LabelPropertyList(Form1.mainDispMess, -1)
@@ -52,7 +52,7 @@ Public Class ItemInfo
     ''' strMeta and strStyle must be built before any page is generated, because every page embeds
     ''' them.
     ''' </summary>
-    Private Sub PetInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ItemInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '初期設定
         strMeta &= "<meta http-equiv='content-type' content='text/html;charset=UTF-8'>" & vbCrLf
@@ -165,7 +165,7 @@ Public Class ItemInfo
 
     End Sub
 
-    Private Sub PetInfo_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub ItemInfo_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         TabDraw()
     End Sub
 
@@ -244,7 +244,7 @@ Public Class ItemInfo
 
     End Sub
 
-    Private Sub lstPetFrom_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstItem.SelectedIndexChanged
+    Private Sub lstItem_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstItem.SelectedIndexChanged
 
         Try
             ' Clearing the list raises this event with no selected item. A Nothing key makes the
@@ -260,7 +260,7 @@ Public Class ItemInfo
 
     End Sub
 
-    Private Sub PetInfo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub ItemInfo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
 
         'タブのマウスオーバー
 
@@ -307,14 +307,14 @@ Public Class ItemInfo
 
     End Sub
 
-    Private Sub PetInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
+    Private Sub ItemInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
 
         Dim CursorPosition As Point = MousePosition
         Dim localPosition As Point = Me.PointToClient(CursorPosition)
         Dim x As Integer = localPosition.X
         Dim y As Integer = localPosition.Y
 
-        ' These bounds must match the layout in TabDraw and in PetInfo_MouseMove, or clicks will
+        ' These bounds must match the layout in TabDraw and in ItemInfo_MouseMove, or clicks will
         ' miss the drawn tabs.
         If x >= 12 And y >= 50 + bmpTabImage(0).Height * 0 And x <= 12 + bmpTabImage(0).Width And y <= 50 + bmpTabImage(0).Height * 1 Then
             SelectTab(0)
@@ -341,7 +341,7 @@ Public Class ItemInfo
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtItemName.TextChanged
+    Private Sub txtItemName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtItemName.TextChanged
         ' The list is rebuilt and the database queried on every keystroke.
         CreateItemList()
 
@@ -358,7 +358,7 @@ Public Class ItemInfo
         Dim intCount As Integer = 0
 
         ' Clearing the list raises SelectedIndexChanged. The handler tolerates this, see
-        ' lstPetFrom_SelectedIndexChanged.
+        ' lstItem_SelectedIndexChanged.
         lstItem.Items.Clear()
         hasItemId.Clear()
 

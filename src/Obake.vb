@@ -74,7 +74,7 @@ Public Class Obake
         g.Dispose()
         bmp.Dispose()
     End Sub
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picClose.Click
+    Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picClose.Click
         'SEをならす
         Form1.PlaySound(Form1.strSoundWindowClose)
         'MainフォームのラベルとLV値を変更

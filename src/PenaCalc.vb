@@ -319,7 +319,7 @@ Public Class PenaCalc
         Call CreateList()
     End Sub
 
-    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub PenaCalc_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Call Me.Close()
@@ -428,11 +428,11 @@ Public Class PenaCalc
     ''' Columns are only created when the table is built, so every column toggle needs a full
     ''' rebuild.
     ''' </summary>
-    Private Sub chkTitle_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk07.CheckedChanged, chk06.CheckedChanged, chk06.CheckedChanged, chk05.CheckedChanged, chk04.CheckedChanged, chk03.CheckedChanged, chk08.CheckedChanged, chk09.CheckedChanged
+    Private Sub chkColumn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk07.CheckedChanged, chk06.CheckedChanged, chk06.CheckedChanged, chk05.CheckedChanged, chk04.CheckedChanged, chk03.CheckedChanged, chk08.CheckedChanged, chk09.CheckedChanged
         Call Me.CreateList()
     End Sub
 
-    Private Sub chkTitle_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTitle.CheckedChanged
+    Private Sub chkTitle_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTitle.CheckedChanged
         ' Header visibility does not change the data, so no rebuild is needed here.
         grdMain.ColumnHeadersVisible = Not chkTitle.Checked
     End Sub

@@ -176,7 +176,7 @@ Public Class PetBag
         End If
     End Sub
     '画面ロード	
-    Private Sub SealPetBag_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+    Private Sub PetBag_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         ' Hidden while images and state are set up; shown again below.
         Me.Visible = False
         '------------------------------------------------------------------------------------------------------------------------------------------

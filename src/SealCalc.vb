@@ -100,7 +100,7 @@ Public Class SealCalc
 #End Region
 
 #Region "---------------------------------------------------    Disposed"
-'***************************************************************************************    Srt_Disposed
+'***************************************************************************************    Sub_SealCalc_Disposed
     '-------------------------------
     '  閉じる直前 
     '-------------------------------
@@ -273,12 +273,12 @@ Public Class SealCalc
     '-------------------------------------------------------------------------------------------
 
 #Region "---------------------------------------------------    MouseDown"
-    '***************************************************************************************    Sub_Calc_MouseDown
+    '***************************************************************************************    Sub_SealCalc_MouseDown
     '---------------------------
     ' おんマウスが下押されたとき 
     '---------------------------
 
-    Private Sub Calc_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub SealCalc_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         ' 座標を指定
         If Not Me.CalcflgMove Then
             ' The grab point is recorded only at the start of a drag, in form coordinates.
@@ -291,7 +291,7 @@ Public Class SealCalc
 
 #Region "---------------------------------------------------    MouseMove"
 
-    '***************************************************************************************    Sub_TextTime_MouseMove
+    '***************************************************************************************    Sub_SealCalc_MouseMove
     '---------------------------
     ' マウスが動いているとき 
     '---------------------------
