@@ -29,7 +29,7 @@ Partial Class InputTime
     Friend WithEvents Button1 As System.Windows.Forms.PictureBox
     Friend WithEvents Button0 As System.Windows.Forms.PictureBox
     Friend WithEvents ButtonMin As System.Windows.Forms.PictureBox
-    Friend WithEvents ButtonSeq As System.Windows.Forms.PictureBox
+    Friend WithEvents ButtonSec As System.Windows.Forms.PictureBox
     Friend WithEvents ButtonClear As System.Windows.Forms.PictureBox
     Friend WithEvents tmrDisp As System.Windows.Forms.Timer
     Friend WithEvents ButtonSubmit As System.Windows.Forms.PictureBox
@@ -42,7 +42,7 @@ Partial Class InputTime
         Me.tmrDisp = New System.Windows.Forms.Timer(Me.components)
         Me.ButtonSubmit = New System.Windows.Forms.PictureBox()
         Me.ButtonClear = New System.Windows.Forms.PictureBox()
-        Me.ButtonSeq = New System.Windows.Forms.PictureBox()
+        Me.ButtonSec = New System.Windows.Forms.PictureBox()
         Me.ButtonMin = New System.Windows.Forms.PictureBox()
         Me.ButtonPower = New System.Windows.Forms.PictureBox()
         Me.Button9 = New System.Windows.Forms.PictureBox()
@@ -58,7 +58,7 @@ Partial Class InputTime
         Me.InputToolTip = New System.Windows.Forms.ToolTip(Me.components)
         CType(Me.ButtonSubmit, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ButtonClear, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ButtonSeq, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ButtonSec, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ButtonMin, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ButtonPower, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Button9, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -112,16 +112,16 @@ Partial Class InputTime
         Me.ButtonClear.TabStop = False
         Me.InputToolTip.SetToolTip(Me.ButtonClear, "表示部をクリアします。" & vbCrLf & "Deleteキーでもおっけ。")
         '
-        'ButtonSeq
+        'ButtonSec
         '
-        Me.ButtonSeq.BackColor = System.Drawing.Color.Transparent
-        Me.ButtonSeq.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ButtonSeq.Location = New System.Drawing.Point(121, 116)
-        Me.ButtonSeq.Name = "ButtonSeq"
-        Me.ButtonSeq.Size = New System.Drawing.Size(86, 26)
-        Me.ButtonSeq.TabIndex = 41
-        Me.ButtonSeq.TabStop = False
-        Me.InputToolTip.SetToolTip(Me.ButtonSeq, "ディスプレイの時間の入力フォーカスを" & vbCrLf & "切り替えます。")
+        Me.ButtonSec.BackColor = System.Drawing.Color.Transparent
+        Me.ButtonSec.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.ButtonSec.Location = New System.Drawing.Point(121, 116)
+        Me.ButtonSec.Name = "ButtonSec"
+        Me.ButtonSec.Size = New System.Drawing.Size(86, 26)
+        Me.ButtonSec.TabIndex = 41
+        Me.ButtonSec.TabStop = False
+        Me.InputToolTip.SetToolTip(Me.ButtonSec, "ディスプレイの時間の入力フォーカスを" & vbCrLf & "切り替えます。")
         '
         'ButtonMin
         '
@@ -262,7 +262,7 @@ Partial Class InputTime
         Me.ClientSize = New System.Drawing.Size(219, 223)
         Me.Controls.Add(Me.ButtonSubmit)
         Me.Controls.Add(Me.ButtonClear)
-        Me.Controls.Add(Me.ButtonSeq)
+        Me.Controls.Add(Me.ButtonSec)
         Me.Controls.Add(Me.ButtonMin)
         Me.Controls.Add(Me.lblResult)
         Me.Controls.Add(Me.ButtonPower)
@@ -284,7 +284,7 @@ Partial Class InputTime
         Me.InputToolTip.SetToolTip(Me, "時間を入力するためのウィンドウです。" & vbCrLf & "一部キーは、キーボードからも入力できます。")
         CType(Me.ButtonSubmit, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ButtonClear, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ButtonSeq, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ButtonSec, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ButtonMin, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ButtonPower, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Button9, System.ComponentModel.ISupportInitialize).EndInit()

@@ -211,7 +211,7 @@ Public Class InputTime
         imgButton(8) = Button8
         imgButton(9) = Button9
         imgButton(10) = ButtonMin
-        imgButton(11) = ButtonSeq
+        imgButton(11) = ButtonSec
         imgButton(14) = ButtonSubmit
         imgButton(16) = ButtonClear
         '電卓ボタンの外観
@@ -602,13 +602,13 @@ Public Class InputTime
         ButtonOff(10)
     End Sub
 
-    Private Sub ButtonSeq_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonSeq.MouseDown
+    Private Sub ButtonSec_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonSec.MouseDown
         ButtonOn(11)
         ' The second field's button puts the cursor on position 2, its tens digit.
         intDigit = 2
     End Sub
 
-    Private Sub ButtonSeq_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonSeq.MouseUp
+    Private Sub ButtonSec_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonSec.MouseUp
         ButtonOff(11)
     End Sub
 

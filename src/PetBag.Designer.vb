@@ -26,7 +26,7 @@ Partial Class PetBag
         Me.lblInputBait = New System.Windows.Forms.Label
         Me.lblTime = New System.Windows.Forms.Label
         Me.lblEndDate = New System.Windows.Forms.Label
-        Me.lblTsuribari = New System.Windows.Forms.Label
+        Me.lblShutdown = New System.Windows.Forms.Label
         Me.SuspendLayout()
         '
         'lblResult
@@ -76,17 +76,17 @@ Partial Class PetBag
         Me.lblEndDate.TabIndex = 53
         Me.lblEndDate.Text = "終了予定時刻"
         '
-        'lblTsuribari
+        'lblShutdown
         '
-        Me.lblTsuribari.AutoSize = True
-        Me.lblTsuribari.BackColor = System.Drawing.Color.FromArgb(CType(CType(252, Byte), Integer), CType(CType(245, Byte), Integer), CType(CType(199, Byte), Integer))
-        Me.lblTsuribari.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblTsuribari.ForeColor = System.Drawing.Color.Red
-        Me.lblTsuribari.Location = New System.Drawing.Point(180, 82)
-        Me.lblTsuribari.Name = "lblTsuribari"
-        Me.lblTsuribari.Size = New System.Drawing.Size(103, 12)
-        Me.lblTsuribari.TabIndex = 57
-        Me.lblTsuribari.Text = "シャットダウンします"
+        Me.lblShutdown.AutoSize = True
+        Me.lblShutdown.BackColor = System.Drawing.Color.FromArgb(CType(CType(252, Byte), Integer), CType(CType(245, Byte), Integer), CType(CType(199, Byte), Integer))
+        Me.lblShutdown.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.lblShutdown.ForeColor = System.Drawing.Color.Red
+        Me.lblShutdown.Location = New System.Drawing.Point(180, 82)
+        Me.lblShutdown.Name = "lblShutdown"
+        Me.lblShutdown.Size = New System.Drawing.Size(103, 12)
+        Me.lblShutdown.TabIndex = 57
+        Me.lblShutdown.Text = "シャットダウンします"
         '
         'PetBag
         '
@@ -95,7 +95,7 @@ Partial Class PetBag
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(145, Byte), Integer), CType(CType(208, Byte), Integer), CType(CType(222, Byte), Integer))
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.ClientSize = New System.Drawing.Size(508, 305)
-        Me.Controls.Add(Me.lblTsuribari)
+        Me.Controls.Add(Me.lblShutdown)
         Me.Controls.Add(Me.lblEndDate)
         Me.Controls.Add(Me.lblTime)
         Me.Controls.Add(Me.lblInputBait)
@@ -115,5 +115,5 @@ Partial Class PetBag
     Friend WithEvents lblInputBait As System.Windows.Forms.Label
     Friend WithEvents lblTime As System.Windows.Forms.Label
     Friend WithEvents lblEndDate As System.Windows.Forms.Label
-    Friend WithEvents lblTsuribari As System.Windows.Forms.Label
+    Friend WithEvents lblShutdown As System.Windows.Forms.Label
 End Class

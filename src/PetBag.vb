@@ -253,10 +253,10 @@ Public Class PetBag
 
         If Form1.flgPetBag = True Then
             bmpMainButton(3) = bmpPetBagShutdown(2)
-            lblTsuribari.Visible = True
+            lblShutdown.Visible = True
         Else
             bmpMainButton(3) = bmpPetBagShutdown(1)
-            lblTsuribari.Visible = False
+            lblShutdown.Visible = False
         End If
 
         ' Only 0 to 3 look normal at first, matching the hundreds rule in ButtonOn.
@@ -710,10 +710,10 @@ Public Class PetBag
         Form1.flgPetBag = Not (Form1.flgPetBag)
         If Form1.flgPetBag Then
             bmpMainButton(3) = bmpPetBagShutdown(2)
-            lblTsuribari.Visible = True
+            lblShutdown.Visible = True
         Else
             bmpMainButton(3) = bmpPetBagShutdown(1)
-            lblTsuribari.Visible = False
+            lblShutdown.Visible = False
         End If
 
 

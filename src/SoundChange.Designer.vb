@@ -81,9 +81,9 @@ Partial Class SoundChange
         Me.Label21 = New System.Windows.Forms.Label
         Me.Label22 = New System.Windows.Forms.Label
         Me.tagPetBag = New System.Windows.Forms.TabPage
-        Me.btnPetBagResetPlay = New System.Windows.Forms.Button
+        Me.btnPetBagStopPlay = New System.Windows.Forms.Button
         Me.btnPetBagStartPlay = New System.Windows.Forms.Button
-        Me.btnPetBagResetReset = New System.Windows.Forms.Button
+        Me.btnPetBagStopReset = New System.Windows.Forms.Button
         Me.btnPetBagStopChange = New System.Windows.Forms.Button
         Me.btnPetBagStartReset = New System.Windows.Forms.Button
         Me.btnPetBagStartChange = New System.Windows.Forms.Button
@@ -702,9 +702,9 @@ Partial Class SoundChange
         '
         'tagPetBag
         '
-        Me.tagPetBag.Controls.Add(Me.btnPetBagResetPlay)
+        Me.tagPetBag.Controls.Add(Me.btnPetBagStopPlay)
         Me.tagPetBag.Controls.Add(Me.btnPetBagStartPlay)
-        Me.tagPetBag.Controls.Add(Me.btnPetBagResetReset)
+        Me.tagPetBag.Controls.Add(Me.btnPetBagStopReset)
         Me.tagPetBag.Controls.Add(Me.btnPetBagStopChange)
         Me.tagPetBag.Controls.Add(Me.btnPetBagStartReset)
         Me.tagPetBag.Controls.Add(Me.btnPetBagStartChange)
@@ -719,14 +719,14 @@ Partial Class SoundChange
         Me.tagPetBag.Text = "ペットかばん"
         Me.tagPetBag.UseVisualStyleBackColor = True
         '
-        'btnPetBagResetPlay
+        'btnPetBagStopPlay
         '
-        Me.btnPetBagResetPlay.Location = New System.Drawing.Point(177, 51)
-        Me.btnPetBagResetPlay.Name = "btnPetBagResetPlay"
-        Me.btnPetBagResetPlay.Size = New System.Drawing.Size(49, 20)
-        Me.btnPetBagResetPlay.TabIndex = 26
-        Me.btnPetBagResetPlay.Text = "再生"
-        Me.btnPetBagResetPlay.UseVisualStyleBackColor = True
+        Me.btnPetBagStopPlay.Location = New System.Drawing.Point(177, 51)
+        Me.btnPetBagStopPlay.Name = "btnPetBagStopPlay"
+        Me.btnPetBagStopPlay.Size = New System.Drawing.Size(49, 20)
+        Me.btnPetBagStopPlay.TabIndex = 26
+        Me.btnPetBagStopPlay.Text = "再生"
+        Me.btnPetBagStopPlay.UseVisualStyleBackColor = True
         '
         'btnPetBagStartPlay
         '
@@ -737,14 +737,14 @@ Partial Class SoundChange
         Me.btnPetBagStartPlay.Text = "再生"
         Me.btnPetBagStartPlay.UseVisualStyleBackColor = True
         '
-        'btnPetBagResetReset
+        'btnPetBagStopReset
         '
-        Me.btnPetBagResetReset.Location = New System.Drawing.Point(232, 51)
-        Me.btnPetBagResetReset.Name = "btnPetBagResetReset"
-        Me.btnPetBagResetReset.Size = New System.Drawing.Size(49, 20)
-        Me.btnPetBagResetReset.TabIndex = 24
-        Me.btnPetBagResetReset.Text = "リセット"
-        Me.btnPetBagResetReset.UseVisualStyleBackColor = True
+        Me.btnPetBagStopReset.Location = New System.Drawing.Point(232, 51)
+        Me.btnPetBagStopReset.Name = "btnPetBagStopReset"
+        Me.btnPetBagStopReset.Size = New System.Drawing.Size(49, 20)
+        Me.btnPetBagStopReset.TabIndex = 24
+        Me.btnPetBagStopReset.Text = "リセット"
+        Me.btnPetBagStopReset.UseVisualStyleBackColor = True
         '
         'btnPetBagStopChange
         '
@@ -927,7 +927,7 @@ Partial Class SoundChange
     Friend WithEvents btnTimerAlarmStartStopChange As System.Windows.Forms.Button
     Friend WithEvents btnFishingHookReset As System.Windows.Forms.Button
     Friend WithEvents btnFishingHookChange As System.Windows.Forms.Button
-    Friend WithEvents btnPetBagResetReset As System.Windows.Forms.Button
+    Friend WithEvents btnPetBagStopReset As System.Windows.Forms.Button
     Friend WithEvents btnPetBagStopChange As System.Windows.Forms.Button
     Friend WithEvents btnPetBagStartReset As System.Windows.Forms.Button
     Friend WithEvents btnPetBagStartChange As System.Windows.Forms.Button
@@ -949,7 +949,7 @@ Partial Class SoundChange
     Friend WithEvents btnFishingHookPlay As System.Windows.Forms.Button
     Friend WithEvents btnFishingStopPlay As System.Windows.Forms.Button
     Friend WithEvents btnFishingStartPlay As System.Windows.Forms.Button
-    Friend WithEvents btnPetBagResetPlay As System.Windows.Forms.Button
+    Friend WithEvents btnPetBagStopPlay As System.Windows.Forms.Button
     Friend WithEvents btnPetBagStartPlay As System.Windows.Forms.Button
     Friend WithEvents btnTimerTimeSignalPlay As System.Windows.Forms.Button
     Friend WithEvents btnTimerTimeSignalReset As System.Windows.Forms.Button

@@ -161,7 +161,7 @@ Public Class SoundChange
         DisplayReset()
     End Sub
 
-    Private Sub btnPetBagResetReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPetBagResetReset.Click
+    Private Sub btnPetBagStopReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPetBagStopReset.Click
 
         Form1.strSoundUPetBagAlarm = ""
         DisplayReset()
@@ -372,7 +372,7 @@ Public Class SoundChange
         Form1.PlaySound("SoundPetBagStart")
     End Sub
 
-    Private Sub btnPetBagResetPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPetBagResetPlay.Click
+    Private Sub btnPetBagStopPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPetBagStopPlay.Click
         Form1.PlaySound("SoundPetBagAlarm")
     End Sub
 End Class
