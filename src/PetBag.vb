@@ -136,11 +136,11 @@ Public Class PetBag
 
     Private Sub PetBag_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then
-            ' Keys.NumPad0 is 96 and Keys.D0 is 48, so both rows map to key numbers 0 to 9.
-            Call ButtonOn(e.KeyCode - 96)
+            ' The keypad and the number row both map to key numbers 0 to 9.
+            Call ButtonOn(e.KeyCode - Keys.NumPad0)
         End If
         If e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9 Then
-            Call ButtonOn(e.KeyCode - 48)
+            Call ButtonOn(e.KeyCode - Keys.D0)
         End If
         If e.KeyCode = Keys.Enter Then
             ' Enter acts as OK (14) and Delete as Clear (16), the numbers the mouse hit test uses.
@@ -155,16 +155,16 @@ Public Class PetBag
     End Sub
     Private Sub PetBag_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then
-            If intDigit = 3 And e.KeyCode - 96 >= 4 And e.KeyCode - 96 <= 9 Then
+            If intDigit = 3 And e.KeyCode - Keys.NumPad0 >= 4 And e.KeyCode - Keys.NumPad0 <= 9 Then
                 Exit Sub
             End If
-            Call ButtonOff(e.KeyCode - 96)
+            Call ButtonOff(e.KeyCode - Keys.NumPad0)
         End If
         If e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9 Then
-            If intDigit = 3 And e.KeyCode - 48 >= 4 And e.KeyCode - 48 <= 9 Then
+            If intDigit = 3 And e.KeyCode - Keys.D0 >= 4 And e.KeyCode - Keys.D0 <= 9 Then
                 Exit Sub
             End If
-            Call ButtonOff(e.KeyCode - 48)
+            Call ButtonOff(e.KeyCode - Keys.D0)
         End If
         If e.KeyCode = Keys.Enter Then
             Call ButtonOff(14)

@@ -116,10 +116,9 @@ Public Class SealCalc
     '--------------------------------------
     Private Sub SealCalc_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         '0～9
-        If CInt(e.KeyCode) >= Keys.NumPad0 And CInt(e.KeyCode) <= Keys.NumPad9 Then ButtonOn(CInt(e.KeyCode) - 96)
-        ' NumPad0–9 have key codes 96–105 and D0–D9 have 48–57, so subtracting the base gives the
-        ' digit index 0–9.
-        If CInt(e.KeyCode) >= Keys.D0 And CInt(e.KeyCode) <= Keys.D9 Then ButtonOn(CInt(e.KeyCode) - 48)
+        If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then ButtonOn(e.KeyCode - Keys.NumPad0)
+        ' Subtracting NumPad0 or D0 gives the digit index 0–9.
+        If e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9 Then ButtonOn(e.KeyCode - Keys.D0)
 
         ' Add, Subtract, Multiply and Divide are the numeric keypad keys. Return is Enter and maps
         ' to =.
@@ -145,10 +144,10 @@ Public Class SealCalc
 
     Private Sub SealCalc_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         '0～9
-        If CInt(e.KeyCode) >= Keys.NumPad0 And CInt(e.KeyCode) <= Keys.NumPad9 Then ButtonOff(CInt(e.KeyCode) - 96)
+        If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then ButtonOff(e.KeyCode - Keys.NumPad0)
         ' Uses the same mapping as KeyDown, so releasing a key restores the image that was shown
         ' as pressed.
-        If CInt(e.KeyCode) >= Keys.D0 And CInt(e.KeyCode) <= Keys.D9 Then ButtonOff(CInt(e.KeyCode) - 48)
+        If e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9 Then ButtonOff(e.KeyCode - Keys.D0)
 
         Select Case e.KeyCode
             Case Keys.Add : ButtonOff(10)   '+
