@@ -158,24 +158,11 @@ Public Class AllObject
 
             Dim strFiles As String() = Directory.GetFiles(strPath, "*.dat")
 
-            Dim strAliasName As String
-            Dim strDir As String
-            Dim arrpath() As String
-            Dim arrfname() As String
             Dim strFile As String
-            Dim strFileDir As String
 
             Dim AllObj As AllObject
 
             For Each strFile In strFiles
-                arrfname = strFile.Split(".")
-                arrpath = strFile.Split("\")
-
-                strAliasName = arrfname(arrfname.Length - 1)
-                strDir = arrpath(arrpath.Length - 1)
-
-                strFileDir = strFile.Substring(0, strFile.Length - strDir.Length)
-
                 AllObj = DirectCast(LoadFromBinaryFile(strFile), AllObject)
                 hasObj.Add(AllObj.Id, AllObj)
                 strRet += AllObj.Id & vbTab
@@ -196,20 +183,6 @@ Public Class AllObject
 
         Try
 
-            Dim arrfname() As String
-            Dim arrpath() As String
-            Dim strDir As String
-            Dim strAliasName As String
-            Dim strPath As String
-
-            arrfname = strFilePath.Split(".")
-            arrpath = strFilePath.Split("\")
-
-            strAliasName = arrfname(arrfname.Length - 1)
-            strDir = arrpath(arrpath.Length - 1)
-
-            strPath = strFilePath.Substring(0, strFilePath.Length - strDir.Length)
-
             ' ＭＹパスからオブジェクト情報を取得
             AllObj = DirectCast(LoadFromBinaryFile(strFilePath), AllObject)
 
@@ -223,20 +196,6 @@ Public Class AllObject
         Dim hasObj As Hashtable = New Hashtable
 
         Try
-
-            Dim arrfname() As String
-            Dim arrpath() As String
-            Dim strDir As String
-            Dim strAliasName As String
-            Dim strPath As String
-
-            arrfname = strFilePath.Split(".")
-            arrpath = strFilePath.Split("\")
-
-            strAliasName = arrfname(arrfname.Length - 1)
-            strDir = arrpath(arrpath.Length - 1)
-
-            strPath = strFilePath.Substring(0, strFilePath.Length - strDir.Length)
 
             ' ＭＹパスから情報を取得
             hasObj = DirectCast(LoadFromBinaryFile(strFilePath), Hashtable)

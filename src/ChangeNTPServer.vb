@@ -1,9 +1,7 @@
 Public Class ChangeNTPServer
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        ' Late-bound through Object, so a renamed method still compiles and fails at runtime as an
-        ' exception caught below.
-        Dim tempNtp As Object = New SealClock.GetNTP
+        Dim tempNtp As New GetNTP
 
         Try
 
@@ -24,7 +22,7 @@ Public Class ChangeNTPServer
     End Sub
 
     Private Sub btnConfirmation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfirmation.Click
-        Dim tempNtp As Object = New SealClock.GetNTP
+        Dim tempNtp As New GetNTP
 
         Try
             MsgBox(tempNtp.DoSocketNTPTime(txtNtpServerUrl.Text))

@@ -144,8 +144,8 @@ Public Class Form1
 
         mousePoint = PointToClient(MousePosition)
 
-        intX = CInt(mousePoint.X)
-        intY = CInt(mousePoint.Y)
+        intX = mousePoint.X
+        intY = mousePoint.Y
 
         If mnuLaunch.Checked = True Then
             ' The launcher stack is numbered bottom-up. The top button is strLauncher(3), matching
@@ -823,10 +823,10 @@ Public Class Form1
 
             mousePoint = PointToClient(MousePosition)
 
-            intX = CInt(mousePoint.X)
-            intY = CInt(mousePoint.Y)
+            intX = mousePoint.X
+            intY = mousePoint.Y
 
-            Dim cur As Object
+            Dim cur As Boolean
             cur = False
 
             If mnuLaunch.Checked Then
@@ -886,7 +886,7 @@ Public Class Form1
 
             DrawLoopImage()
 
-            If CBool(cur) = True Then
+            If cur = True Then
                 Cursor = Cursors.Hand
             Else
                 ToolTip.SetToolTip(Me, "")
@@ -948,8 +948,6 @@ Public Class Form1
         ' The same value is applied to bmenu.
         Me.Opacity = sukesuke
         bmenu.Opacity = sukesuke
-
-        Exit Sub
 
     End Sub
 
@@ -1606,8 +1604,6 @@ Public Class Form1
 
     Private Sub OnstpwchStop()
         swcStopwatch.Stop()
-        Dim temp As Object = timeDispSTW.Text
-        timeDispSTW.Text = temp
 
         LabelPropertyList(mainDispMess, -1)
 
@@ -1656,8 +1652,8 @@ Public Class Form1
 
         mousePoint = PointToClient(MousePosition)
 
-        intX = CInt(mousePoint.X)
-        intY = CInt(mousePoint.Y)
+        intX = mousePoint.X
+        intY = mousePoint.Y
 
 
         If intX >= 282 And intY >= 186 And intX <= 339 And intY <= 232 Then

@@ -83,11 +83,11 @@ Public Class InputTime
         If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then
             ' Digit keys map through their offset from NumPad0 or D0, so NumPad7 and D7 both give
             ' 7.
-            ButtonOn(CInt(e.KeyCode - Keys.NumPad0))
+            ButtonOn(e.KeyCode - Keys.NumPad0)
         End If
 
         If e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9 Then
-            ButtonOn(CInt(e.KeyCode - Keys.D0))
+            ButtonOn(e.KeyCode - Keys.D0)
         End If
 
         '記号入力
@@ -118,21 +118,21 @@ Public Class InputTime
         '数字入力から
         If e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then
             '時・分・秒入力時、時は0～2までしか押せないようにする
-            If intDigit = 2 And CInt(e.KeyCode - Keys.NumPad0) >= 6 And CInt(e.KeyCode - Keys.NumPad0) <= 9 Then
+            If intDigit = 2 And e.KeyCode - Keys.NumPad0 >= 6 And e.KeyCode - Keys.NumPad0 <= 9 Then
                 ' Skipping ButtonOff here keeps the pressed look that marks 6–9 as blocked at this
                 ' position.
                 Exit Sub
             End If
-            ButtonOff(CInt(e.KeyCode - Keys.NumPad0))
+            ButtonOff(e.KeyCode - Keys.NumPad0)
         End If
 
         If e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9 Then
             '時・分・秒入力時、時は0～2までしか押せないようにする
-            If intDigit = 2 And CInt(e.KeyCode - Keys.D0) >= 6 And CInt(e.KeyCode - Keys.D0) <= 9 Then
+            If intDigit = 2 And e.KeyCode - Keys.D0 >= 6 And e.KeyCode - Keys.D0 <= 9 Then
                 ' Same as for the number pad: 6–9 keep their blocked look.
                 Exit Sub
             End If
-            ButtonOff(CInt(e.KeyCode - Keys.D0))
+            ButtonOff(e.KeyCode - Keys.D0)
         End If
 
         '記号入力

@@ -380,7 +380,6 @@ Public Class PenaCalc
 
     'PT格差
     Private Function PTBonus_Subroutine() As Double
-        Dim dblSampleTank As Double
         '経験値成分を見る為　バイルのLvが0の場合計算しない
         If aryPTLevel(1) = 0 Then
             PTBonus_Subroutine = 0
@@ -395,9 +394,7 @@ Public Class PenaCalc
         Next
 
         'PT格差計算
-        dblSampleTank = (aryPTLevel(1) * aryPTLevel(1)) / intSub2
-
-        PTBonus_Subroutine = dblSampleTank
+        PTBonus_Subroutine = (aryPTLevel(1) * aryPTLevel(1)) / intSub2
 
     End Function
 

@@ -492,7 +492,6 @@ Public Class PetBag
 
     End Sub
     Private Sub DrawLoopImage()
-        Dim formg As Drawing.Graphics 'かりキャンパス
         Dim g As System.Drawing.Graphics 'かりキャンパス用の
         Dim bmpTmp As Drawing.Bitmap 'かりキャンパス
 
@@ -551,7 +550,6 @@ Public Class PetBag
         bmpTmp.Dispose()
 
         g.Dispose()
-        formg = Nothing
 
     End Sub
     Private Sub ButtonOn(ByVal intNum As Integer)

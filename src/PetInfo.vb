@@ -137,7 +137,6 @@ Public Class PetInfo
         Dim bmpBox As New Bitmap(Me.Width, Me.Height)
         Dim g As Graphics = Graphics.FromImage(bmpBox)
         Dim gf As Graphics
-        Dim dagx As Integer = 0
         Dim j As Integer
 
         j = 0

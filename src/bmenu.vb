@@ -63,7 +63,6 @@ Public Class bmenu
         ' the next drag ends.
         Me.Left = Form1.intbmenuX
         Me.Top = Form1.intbmenuY
-        Dim fadeamount As Integer = 1
         ' Form.Opacity takes 0.0 to 1.0.
         Me.Opacity = Form1.sukesuke
     End Sub
