@@ -940,9 +940,9 @@ Public Class Form1
     End Sub
 
 
-    Public Sub setSukesuke(ByVal intPercent As Double)
+    Public Sub setSukesuke(ByVal dblOpacity As Double)
 
-        sukesuke = intPercent
+        sukesuke = dblOpacity
 
         ' The value is used directly as Opacity, so 1.0 is fully opaque and 0.5 half see-through.
         ' The same value is applied to bmenu.
@@ -1382,14 +1382,14 @@ Public Class Form1
         ' Seconds left on the pet timer. Assigning the Double to a Long rounds. Example: tmrown
         ' 240 and 100.2 s elapsed give 140, shown as "02:20". 250.4 s elapsed gives -10, shown as
         ' "-00:10" (overdue).
-        Dim NowL As Long = tmrown - swcPet.ElapsedMilliseconds / 1000
-        Dim ntiOver As Boolean
+        Dim lngLeft As Long = tmrown - swcPet.ElapsedMilliseconds / 1000
+        Dim flgOverdue As Boolean
 
-        If NowL < 0 Then
-            NowL = NowL * -1
-            ntiOver = True
+        If lngLeft < 0 Then
+            lngLeft = lngLeft * -1
+            flgOverdue = True
         Else
-            ntiOver = False
+            flgOverdue = False
         End If
 
         If flgPetTimerDisp = True Then
@@ -1400,7 +1400,7 @@ Public Class Form1
             g.FillRectangle(Brushes.White, 0, 0, 40, 14)
             Dim fontLabelPetTimer As New Font("Arial", 11, FontStyle.Bold)
 
-            g.DrawString(IIf(ntiOver, "-", "") + Format(NowL \ 60, "00") + ":" + Format(NowL Mod 60, "00"), fontLabelPetTimer, Brushes.Black, 0, 0)
+            g.DrawString(IIf(flgOverdue, "-", "") + Format(lngLeft \ 60, "00") + ":" + Format(lngLeft Mod 60, "00"), fontLabelPetTimer, Brushes.Black, 0, 0)
             Dim g2 As System.Drawing.Graphics = Me.CreateGraphics
             g2.DrawImage(txtLabelPetTimer, 289, 169)
             fontLabelPetTimer.Dispose()
@@ -1586,19 +1586,19 @@ Public Class Form1
         ' start again resumes the live display.
         If swcStopwatch.IsRunning And flgTimerSplit = False Then
             Dim HH As Integer
-            ' Example: 3,725,678 ms gives 372,567 hundredths. That is ii=3725 s, MM=62, HH=1, and
+            ' Example: 3,725,678 ms gives 372,567 hundredths. That is SS=3725 s, MM=62, HH=1, and
             ' after the remainders it reads "01:02:05:67". The interval is 10 ms, so hundredths
             ' can visibly skip.
-            Dim Sec As Integer = CInt(swcStopwatch.ElapsedMilliseconds \ 10) '経過時間を1/100秒単位に変換
+            Dim Hundredths As Integer = CInt(swcStopwatch.ElapsedMilliseconds \ 10) '経過時間を1/100秒単位に変換
             Dim MM As Integer
-            Dim ii As Integer = Sec \ 100  '秒
-            MM = ii \ 60  '分
+            Dim SS As Integer = Hundredths \ 100  '秒
+            MM = SS \ 60  '分
             HH = MM \ 60 '時間
 
-            Sec = Sec - ii * 100 '1/100秒の端数
-            ii = ii - MM * 60 '秒の端数
+            Hundredths = Hundredths - SS * 100 '1/100秒の端数
+            SS = SS - MM * 60 '秒の端数
             MM = MM - HH * 60 '分の端数
-            timeDispSTW.Text = Format(HH, "00") & ":" & Format(MM, "00") & ":" & Format(ii, "00") & ":" & Format(Sec, "00")
+            timeDispSTW.Text = Format(HH, "00") & ":" & Format(MM, "00") & ":" & Format(SS, "00") & ":" & Format(Hundredths, "00")
         End If
     End Sub
 
@@ -1917,7 +1917,7 @@ Public Class Form1
     Public Sub PlaySound(ByVal strFile As String, ByVal PlayMode As AudioPlayMode)
 
         Dim flgSoundUChange = False
-        Dim tmpstrFile As String = strFile
+        Dim strKey As String = strFile
 
         ' File.Exists is False for an empty or Nothing path, so an empty custom setting falls back
         ' to the built-in sound.
@@ -2002,19 +2002,19 @@ Public Class Form1
                 ' The resource key (for example "SoundSWStart") doubles as the MCI alias. Stop and
                 ' Close on the alias release any earlier playback of the same sound before it is
                 ' reopened.
-                strCmd = "Stop " & tmpstrFile & " "
+                strCmd = "Stop " & strKey & " "
                 Dim strReturn As String = ""
                 mciSendString(strCmd, strReturn, 0, 0)
 
-                strCmd = "Close " & tmpstrFile & " "
+                strCmd = "Close " & strKey & " "
                 strReturn = ""
                 mciSendString(strCmd, strReturn, 0, 0)
 
-                strCmd = "Open """ & strFile.Replace("\", "\\") & """ Alias " & tmpstrFile & " "
+                strCmd = "Open """ & strFile.Replace("\", "\\") & """ Alias " & strKey & " "
                 strReturn = ""
                 mciSendString(strCmd, strReturn, 0, 0)
 
-                strCmd = "Play " & tmpstrFile & " "
+                strCmd = "Play " & strKey & " "
                 strReturn = ""
                 mciSendString(strCmd, strReturn, 0, 0)
 

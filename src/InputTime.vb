@@ -228,18 +228,16 @@ Public Class InputTime
 
         '入力時間の初期設定
         If Form1.intInputTimerStatus = 1 Then
-            Dim typM As Integer
-            Dim typS As Integer
-            Dim typTime As Integer
-            typTime = Form1.tmrown
-            typS = typTime Mod 60
+            Dim intMinute As Integer
+            Dim intSecond As Integer
+            intSecond = Form1.tmrown Mod 60
             ' Example: tmrown 750 gives 12 minutes 30 seconds, split into digits 1, 2, 3, 0. Each
             ' slot holds a single digit only while tmrown is below 6000.
-            typM = typTime \ 60
-            intInput(4) = typM \ 10
-            intInput(3) = typM Mod 10
-            intInput(2) = typS \ 10
-            intInput(1) = typS Mod 10
+            intMinute = Form1.tmrown \ 60
+            intInput(4) = intMinute \ 10
+            intInput(3) = intMinute Mod 10
+            intInput(2) = intSecond \ 10
+            intInput(1) = intSecond Mod 10
         ElseIf Form1.intInputTimerStatus = 2 Then
             Dim alarmSpliter() As String
             Dim alarmHour

@@ -194,7 +194,7 @@ Public Class PenaCalc
         If chk09.Checked = False Then table.Columns.Add(New DataColumn("PT各自", GetType([String])))
 
         Dim str As String
-        Dim dobPTBonus As Double
+        Dim dobPlayerShare As Double
         Dim rs As SQLiteDataReader
         Dim dobExp, dobPenalty As Double
         Dim sbuExp As String
@@ -244,7 +244,7 @@ Public Class PenaCalc
             cmd.CommandText = str
             rs = cmd.ExecuteReader()
             ' The player's share depends only on party levels, so it is worked out once per list.
-            dobPTBonus = PTBonus_Subroutine()
+            dobPlayerShare = PTBonus_PlayerShare()
 
             While rs.Read()
 
@@ -276,10 +276,10 @@ Public Class PenaCalc
                     If chk08.Checked = False Then newRow(intColCnt) = 0 : intColCnt += 1
                     If chk09.Checked = False Then newRow(intColCnt) = 0 : intColCnt += 1
                 Else
-                    If chk08.Checked = False Then newRow(intColCnt) = (PTBonus_Equability(CInt(rs("EXPERIENCE")), dobPTBonus).ToString("##0")) : intColCnt += 1
+                    If chk08.Checked = False Then newRow(intColCnt) = (PTBonus_Equability(CInt(rs("EXPERIENCE")), dobPlayerShare).ToString("##0")) : intColCnt += 1
                     ' The bonus is rounded once here so that the total and the "(@...)" part
                     ' agree.
-                    intOrderEx = CInt(PTBonus_Severalty(CInt(rs("EXPERIENCE")), dobPTBonus).ToString("##0"))
+                    intOrderEx = CInt(PTBonus_Severalty(CInt(rs("EXPERIENCE")), dobPlayerShare).ToString("##0"))
                     If chk09.Checked = False Then newRow(intColCnt) = (CInt(rs("EXPERIENCE")) + intOrderEx).ToString & _
                                                                         "(@" & intOrderEx & ")" : intColCnt += 1
                 End If
@@ -352,7 +352,7 @@ Public Class PenaCalc
     ''' The result is (experience + party bonus * job factor) * player share, rounded to an Integer.
     ''' Example: 200 exp, 3 members, job 0, share 1/3 gives (200 + 60) / 3 ≈ 87.
     ''' </summary>
-    Private Function PTBonus_Equability(ByVal intExp As Integer, ByVal dobSubroutine As Double) As Integer
+    Private Function PTBonus_Equability(ByVal intExp As Integer, ByVal dobPlayerShare As Double) As Integer
         'PTなしなら計算しない
         If intPTCount = 1 Then
             PTBonus_Equability = 0
@@ -361,13 +361,13 @@ Public Class PenaCalc
 
         'PT成分を抜いた経験値を出した後に、均等配分を出してから、
         PTBonus_Equability = (intExp + PTBonus_MonsterExp(intExp) * _
-                               PTBonus_Job(aryPTJob(1))) * dobSubroutine
+                               PTBonus_Job(aryPTJob(1))) * dobPlayerShare
     End Function
 
     ''' <summary>
     ''' Only the party bonus is scaled by the share. The caller adds the base experience back.
     ''' </summary>
-    Private Function PTBonus_Severalty(ByVal intExp As Integer, ByVal dobSubroutine As Double) As Integer
+    Private Function PTBonus_Severalty(ByVal intExp As Integer, ByVal dobPlayerShare As Double) As Integer
         'PTなしなら計算しない
         If intPTCount = 1 Then
             PTBonus_Severalty = 0
@@ -375,26 +375,26 @@ Public Class PenaCalc
         End If
 
         'PT成分による各自を算出して返す
-        PTBonus_Severalty = PTBonus_MonsterExp(intExp) * dobSubroutine
+        PTBonus_Severalty = PTBonus_MonsterExp(intExp) * dobPlayerShare
     End Function
 
     'PT格差
-    Private Function PTBonus_Subroutine() As Double
+    Private Function PTBonus_PlayerShare() As Double
         '経験値成分を見る為　バイルのLvが0の場合計算しない
         If aryPTLevel(1) = 0 Then
-            PTBonus_Subroutine = 0
+            PTBonus_PlayerShare = 0
             Exit Function
         End If
         '計算
-        Dim intSub1 As Integer
-        Dim intSub2 As Long
-        intSub2 = 0
-        For intSub1 = 1 To intPTCount
-            intSub2 = intSub2 + (aryPTLevel(intSub1) * aryPTLevel(intSub1))
+        Dim intCnt1 As Integer
+        Dim lngSquareSum As Long
+        lngSquareSum = 0
+        For intCnt1 = 1 To intPTCount
+            lngSquareSum = lngSquareSum + (aryPTLevel(intCnt1) * aryPTLevel(intCnt1))
         Next
 
         'PT格差計算
-        PTBonus_Subroutine = (aryPTLevel(1) * aryPTLevel(1)) / intSub2
+        PTBonus_PlayerShare = (aryPTLevel(1) * aryPTLevel(1)) / lngSquareSum
 
     End Function
 

@@ -8,7 +8,7 @@ Imports System.Xml.Serialization
 ''' under the old name load as defaults.
 ''' </summary>
 Public Class Settings
-    Private _DispMouth As Boolean '時計マウス追従
+    Private _DispMouse As Boolean '時計マウス追従
     Private _DisplayLeft As Integer = 0 '時計の左座標
     Private _DisplayTop As Integer = 0 '時計の上座標
     Private _bmenuDisplayLeft As Integer = 0 'ボタンメニューの左座標
