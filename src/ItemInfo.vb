@@ -43,7 +43,6 @@ Public Class ItemInfo
         ' The -1 argument is passed to the main window on close, together with the close sound.
         Form1.LabelPropertyList(Form1.mainDispMess, -1)
 
-        '「自己解決問題11」
         conn.Close()
 
     End Sub

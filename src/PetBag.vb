@@ -624,14 +624,14 @@ Public Class PetBag
         '入力待ちのとき点滅する処理
         If Form1.swcPetBag.IsRunning = True Then
 
-            '1-1.開始している				
-            '2-1.残り時間を表示する
+            '開始している
+            '残り時間を表示する
             Call PutDisp(CInt(Form1.tmrPetBag.Interval - Form1.swcPetBag.ElapsedMilliseconds))
             ' Redraw each tick so the bar follows the stopwatch.
             Call DrawLoopImage()
 
         Else
-            '1-2.開始していない
+            '開始していない
             Dim strResult As String = ""
             ' When idle the current place shows "_." on every other tick, giving a blinking
             ' cursor.
