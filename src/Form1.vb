@@ -251,6 +251,8 @@ Public Class Form1
             If frm IsNot Me Then frm.Close()
         Next
         flgBmenu = flgBmenuOpen
+        ' Mono doesn't put NotifyIcon1 in components, so the icon leaves the tray here, not at Dispose.
+        NotifyIcon1.Visible = False
         Application.Exit()
     End Sub
 

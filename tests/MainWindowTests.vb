@@ -353,6 +353,8 @@ Public Class MainWindowTests
                   Assert.True(f.IsDisposed)
                   Assert.True(b.IsDisposed)
                   Assert.Same(f, MyProject.Forms.m_Form1)
+                  ' The tray icon is gone too, or its finalizer stalls or crashes the exit.
+                  Assert.False(f.NotifyIcon1.Visible)
                   Dim strXml As String = File.ReadAllText("Setting.xml")
                   Assert.Contains("<DisplayLeft>123</DisplayLeft>", strXml)
                   Assert.Contains("<DisplayTop>45</DisplayTop>", strXml)
