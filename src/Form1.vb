@@ -183,6 +183,8 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        ' Mono doesn't put NotifyIcon1 in components, so the icon leaves the tray here, on every exit.
+        NotifyIcon1.Visible = False
         ' Settings are written only on a normal run. After a failed resource load, saving would
         ' overwrite the user's file with defaults.
         If Not flgEmergency Then
@@ -251,8 +253,6 @@ Public Class Form1
             If frm IsNot Me Then frm.Close()
         Next
         flgBmenu = flgBmenuOpen
-        ' Mono doesn't put NotifyIcon1 in components, so the icon leaves the tray here, not at Dispose.
-        NotifyIcon1.Visible = False
         Application.Exit()
     End Sub
 
