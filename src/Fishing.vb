@@ -478,12 +478,7 @@ Public Class Fishing
             'disp現在残り個数
             PutDisp(Form1.intFishing * 1000 * intOnesTime)
 
-            ' Back at the hundreds place: only 0 to 3 look usable.
             intDigit = 3
-            For i As Integer = 1 To 9
-                imgButton(i) = (i <= 3)
-            Next
-            DrawLoopImage()
             btnStart.Enabled = True
         ElseIf intNum = 16 Then
             'キー Delete
@@ -493,6 +488,8 @@ Public Class Fishing
             intDigit = 3
 
             lblResult.Text = intInput(3).ToString & intInput(2).ToString & intInput(1).ToString & "個"
+        End If
+        If intNum = 14 Or intNum = 16 Then
             ' Back at the hundreds place: only 0 to 3 look usable.
             For i As Integer = 1 To 9
                 imgButton(i) = (i <= 3)

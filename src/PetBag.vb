@@ -587,13 +587,8 @@ Public Class PetBag
                     Form1.intPetBag = tmp
                     Form1.PlaySound(Form1.strSoundInputSubmit)
                     Call PutDisp(Form1.intPetBag * 1000 * intOnesTime)
-                    ' The next digit typed starts again at the hundreds place, where only 0 to 3
-                    ' look usable.
+                    ' The next digit typed starts again at the hundreds place.
                     intDigit = 3
-                    For i As Integer = 1 To 9
-                        imgButton(i) = (i <= 3)
-                    Next
-                    Call DrawLoopImage()
                     flgStartButton = True
                 Case 16
                     'クリアボタン
@@ -602,13 +597,15 @@ Public Class PetBag
                     intInput(1) = 0
                     intDigit = 3
                     lblResult.Text = intInput(3).ToString & intInput(2).ToString & intInput(1).ToString & "個"
-                    ' Back at the hundreds place: only 0 to 3 look usable.
-                    For i As Integer = 1 To 9
-                        imgButton(i) = (i <= 3)
-                    Next
-                    Call DrawLoopImage()
 
             End Select
+            If intNum = 14 Or intNum = 16 Then
+                ' Back at the hundreds place: only 0 to 3 look usable.
+                For i As Integer = 1 To 9
+                    imgButton(i) = (i <= 3)
+                Next
+                Call DrawLoopImage()
+            End If
         End If
         Form1.PlaySound(Form1.strSoundInput)
 
